@@ -1,0 +1,647 @@
+Imports System.Runtime.InteropServices
+
+Partial Class Form1
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    ''' <summary>
+    ''' These header groups work as pairs. Opening one collapses its partner, and the vertical
+    ''' pin marks the open one.
+    ''' </summary>
+    Private Sub Header11_Click(sender As Object, e As EventArgs) Handles Header11.Click
+        Header11.Collapsed = False
+        Header12.Collapsed = True
+        ButtonSpecHeader11.Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.PinVertical
+        ButtonSpecHeader12.Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.PinHorizontal
+    End Sub
+    Private Sub Header12_Click(sender As Object, e As EventArgs) Handles Header12.Click
+        Header11.Collapsed = True
+        Header12.Collapsed = False
+        ButtonSpecHeader11.Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.PinHorizontal
+        ButtonSpecHeader12.Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.PinVertical
+    End Sub
+
+    ''' <summary>
+    ''' Opening this panel selects colour slot 5, the font colour, for KryptonColorButton1. That
+    ''' happens only when the text comes from a font and text 1 exists. Otherwise the editor
+    ''' falls back to slot 1, Front/Back.
+    ''' </summary>
+    Private Sub Header14_Click(sender As Object, e As EventArgs) Handles Header14.Click
+        Header14.Collapsed = False
+        Header15.Collapsed = True
+        ButtonSpecHeader14.Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.PinVertical
+        ButtonSpecHeader15.Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.PinHorizontal
+
+
+        If Jersey.FromFont = True And Jersey.noText = False Then
+            Jersey.selColor = 5
+            KryptonContextMenuRadioButton5.Checked = True
+            KryptonContextMenuRadioButton5.Enabled = True
+            KryptonColorButton1.Text = "Font Color"
+            KryptonColorButton1.SelectedColor = Jersey.c5
+            dbSelectColorItem.Text = "Font"
+            rdoNudgeText1.Checked = True
+        Else
+            KryptonContextMenuRadioButton1.Checked = True
+            Jersey.selColor = 1
+            KryptonColorButton1.Text = "Front/Back Color"
+            KryptonColorButton1.SelectedColor = Jersey.c1
+            dbSelectColorItem.Text = "Front/Back"
+
+        End If
+    End Sub
+    ''' <summary>
+    ''' Same as Header14_Click, but for the second text line, which uses colour slot 24 and
+    ''' nudge button 2.
+    ''' </summary>
+    Private Sub Header15_Click(sender As Object, e As EventArgs) Handles Header15.Click
+        Header14.Collapsed = True
+        Header15.Collapsed = False
+        ButtonSpecHeader14.Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.PinHorizontal
+        ButtonSpecHeader15.Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.PinVertical
+
+
+        If Jersey.FromFont = True And Jersey.noText2 = False Then
+            Jersey.selColor = 24
+            KryptonContextMenuRadioButton24.Checked = True
+            KryptonContextMenuRadioButton24.Enabled = True
+            KryptonColorButton1.Text = "Font 2 Color"
+            KryptonColorButton1.SelectedColor = Jersey.c24
+            dbSelectColorItem.Text = "Font 2"
+            rdoNudgeText2.Checked = True
+        Else
+            KryptonContextMenuRadioButton1.Checked = True
+            Jersey.selColor = 1
+            KryptonColorButton1.Text = "Front/Back Color"
+            KryptonColorButton1.SelectedColor = Jersey.c1
+            dbSelectColorItem.Text = "Front/Back"
+
+        End If
+
+    End Sub
+
+    Private Sub Header16_Click(sender As Object, e As EventArgs) Handles Header16.Click
+        Header16.Collapsed = False
+        Header17.Collapsed = True
+        ButtonSpecHeader16.Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.PinVertical
+        ButtonSpecHeader17.Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.PinHorizontal
+    End Sub
+
+    Private Sub Header17_Click(sender As Object, e As EventArgs) Handles Header17.Click
+        Header16.Collapsed = True
+        Header17.Collapsed = False
+        ButtonSpecHeader16.Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.PinHorizontal
+        ButtonSpecHeader17.Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.PinVertical
+    End Sub
+    Private Sub btnOpenTemplate_Click(sender As Object, e As EventArgs) Handles btnOpenTemplate.Click
+        OpenFileDialog1.Title = "Open Template"
+        OpenFileDialog1.Filter = "Image Files (*.xml)|*.xml"
+        OpenFileDialog1.InitialDirectory = TemplatesFolder
+        OpenFileDialog1.FileName = Jersey.TemplateName & ".xml"
+        Try
+            If OpenFileDialog1.ShowDialog() <> DialogResult.Cancel Then
+                Cursor = Cursors.WaitCursor
+                DoNotLoad = True
+                ResetAllControls()
+
+
+                ' The template order array is cleared first so that, if the template stores no
+                ' layer order, element 0 stays Nothing. Otherwise the previous template's
+                ' order would be taken for this one.
+                Array.Clear(aPaintTemplateOrder, 0, aPaintTemplateOrder.Length)
+
+                ' The directory keeps a trailing backslash so file names can be appended to
+                ' it. The path and name are set before getTemplate runs.
+                Jersey.TemplatePath = System.IO.Path.GetDirectoryName(OpenFileDialog1.FileName) & "\"
+                Jersey.TemplateName = System.IO.Path.GetFileNameWithoutExtension(OpenFileDialog1.FileName)
+                getTemplate()
+
+
+                ' The template order is copied unconditionally. If it turns out to be empty,
+                ' the default order overwrites it below. Array.Copy throws if
+                ' aPaintTemplateOrder is shorter than aPaintOrder.
+                Array.Copy(aPaintTemplateOrder, aPaintOrder, aPaintOrder.Length)
+
+
+                ' Element 0 being set is the sole test for whether the template carried its
+                ' own layer order.
+                If aPaintTemplateOrder(0) IsNot Nothing Then
+                    Jersey.PaintOrderUsed = "Template"
+                    ToolStripStatusLabel3.Text = "Layer Order: " & Jersey.PaintOrderUsed
+                    Jersey.UseTemplateOrder = True
+                Else
+
+                    Array.Copy(aPaintDefaultOrder, aPaintOrder, aPaintOrder.Length)
+
+                    Jersey.PaintOrderUsed = "Default"
+                    ToolStripStatusLabel3.Text = "Layer Order: " & Jersey.PaintOrderUsed
+                    Jersey.UseTemplateOrder = False
+                End If
+
+
+                SetFromImageControls()
+                SetFromFontControls()
+
+                ' A new UndoRedoManager replaces the old one, so the history of the previous
+                ' design goes with it. Both buttons are disabled to match the empty history.
+                frmUndoRedoManager = New UndoRedoManager(Me, btnRedo, btnUndo)
+                btnUndo.Enabled = False
+                btnRedo.Enabled = False
+                ToolStripStatusLabel1.Text = "Template " & ControlChars.Quote & Jersey.TempTeamName & ControlChars.Quote & " Loaded"
+                Cursor = Cursors.Default
+            End If
+        Catch ex As Exception
+            ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' The current layer order is copied into the template order first, so the saved template
+    ''' records the order in use.
+    ''' </summary>
+    Private Sub btnSaveTemplate_Click(sender As Object, e As EventArgs) Handles btnSaveTemplate.Click
+        Array.Copy(aPaintOrder, aPaintTemplateOrder, aPaintTemplateOrder.Length)
+        saveTemplate()
+
+    End Sub
+
+    ''' <summary>
+    ''' Saves what pbJersey currently shows. The PNG has the picture box's client size, so a 400
+    ''' by 300 client area gives a 400 by 300 image. The file name is txtNewTeamName.Text as
+    ''' typed, with no extension added. JerseyFolder is joined to it directly, so it must end in
+    ''' a path separator.
+    ''' </summary>
+    Private Sub btnSaveJersey_Click(sender As Object, e As EventArgs) Handles btnSaveJersey.Click
+        Dim jerseyBitmap As New Bitmap(pbJersey.ClientSize.Width, pbJersey.ClientSize.Height)
+        pbJersey.DrawToBitmap(jerseyBitmap, pbJersey.ClientRectangle)
+        Dim msg As Integer
+        Try
+            If My.Computer.FileSystem.FileExists(JerseyFolder & txtNewTeamName.Text) Then
+
+                msg = ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show("File exist." & vbNewLine _
+                & vbNewLine & JerseyFolder & txtNewTeamName.Text _
+                    & vbNewLine & vbNewLine _
+                    & "Do you want to overwrite the existing file?", "Overwrite file?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                ' msg holds a DialogResult. DialogResult.Yes and MsgBoxResult.Yes are both 6,
+                ' and both No values are 7, so these comparisons match.
+                If msg = MsgBoxResult.Yes Then
+                    Microsoft.VisualBasic.FileIO.FileSystem.DeleteFile(JerseyFolder & txtNewTeamName.Text)
+                    jerseyBitmap.Save(JerseyFolder & txtNewTeamName.Text, System.Drawing.Imaging.ImageFormat.Png)
+                    ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show("Jersey Saved" _
+                & vbNewLine & vbNewLine & JerseyFolder & txtNewTeamName.Text, "Information", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                ElseIf msg = MsgBoxResult.No Then
+                    Exit Sub
+                End If
+            ElseIf Not IO.Directory.Exists(JerseyFolder) Then
+                ' Set the Task Dialog properties.
+                KryptonTaskDialog.WindowTitle = "Save location in Options not found!"
+                KryptonTaskDialog.MainInstruction = "Folder does not exist."
+                KryptonTaskDialog.Content = JerseyFolder
+                KryptonTaskDialog.Icon = _
+                    CType(System.Enum.Parse(GetType(MessageBoxIcon), _
+                                            MessageBoxIcon.Exclamation), _
+                          MessageBoxIcon)
+
+                KryptonTaskDialog.CommonButtons = ComponentFactory.Krypton.Toolkit.TaskDialogButtons.Yes
+
+                ' Define the command buttons that will be shown within the Task Dialog.
+                Dim btnGotoOptions As New ComponentFactory.Krypton.Toolkit.KryptonTaskDialogCommand()
+                Dim btnCreateFolder As New ComponentFactory.Krypton.Toolkit.KryptonTaskDialogCommand()
+                '
+                ' Set the properties of the buttons.
+                '
+                btnGotoOptions.Text = "Change Path in Options"
+                btnCreateFolder.Text = "Create Folder Now"
+
+                btnGotoOptions.Image = My.Resources.arrow_right_green
+                btnCreateFolder.Image = My.Resources.arrow_right_green
+                '
+                ' Define the Click event handlers.
+                '
+                AddHandler btnGotoOptions.Execute, AddressOf GotoOptions_Execute
+                AddHandler btnCreateFolder.Execute, AddressOf CreateFolder_Execute
+                ' Add the buttons to the collection of CommandButtons.
+                KryptonTaskDialog.CommandButtons.Add(btnGotoOptions)
+                KryptonTaskDialog.CommandButtons.Add(btnCreateFolder)
+
+                ' Show the Task Dialog.
+                KryptonTaskDialog.ShowDialog(Me)
+
+                ' The commands are removed and disposed after the dialog closes, so a later
+                ' missing-folder save does not show duplicate buttons.
+                KryptonTaskDialog.CommandButtons.Clear()
+                btnGotoOptions.Dispose()
+                btnCreateFolder.Dispose()
+                KryptonTaskDialog.Dispose()
+
+            Else
+                jerseyBitmap.Save(JerseyFolder & txtNewTeamName.Text, System.Drawing.Imaging.ImageFormat.Png)
+                ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show("Jersey Saved" _
+                & vbNewLine & vbNewLine & JerseyFolder & txtNewTeamName.Text, "Information", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            End If
+        Catch ex As Exception
+            ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+        jerseyBitmap.Dispose()
+    End Sub
+    ''' <summary>
+    ''' Only opens Options. The jersey is not saved, so the user has to press save again
+    ''' afterwards.
+    ''' </summary>
+    Public Sub GotoOptions_Execute()
+        Options.ShowDialog()
+        Options.Dispose()
+        pbJersey.Invalidate()
+        ToolStripStatusLabel3.Text = "Layer Order: " & Jersey.PaintOrderUsed
+    End Sub
+
+    ''' <summary>
+    ''' The bitmap from btnSaveJersey_Click is not passed in, so the design is rendered again
+    ''' here. No overwrite prompt is needed because the folder did not exist. Using disposes the
+    ''' bitmap even if Save throws.
+    ''' </summary>
+    Public Sub CreateFolder_Execute()
+        Dim jerseyBitmap As New Bitmap(pbJersey.ClientSize.Width, pbJersey.ClientSize.Height)
+        Try
+            Using (jerseyBitmap)
+                pbJersey.DrawToBitmap(jerseyBitmap, pbJersey.ClientRectangle)
+                IO.Directory.CreateDirectory(JerseyFolder)
+                jerseyBitmap.Save(JerseyFolder & txtNewTeamName.Text, System.Drawing.Imaging.ImageFormat.Png)
+            End Using
+            ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show("Jersey Saved" _
+                    & vbNewLine & vbNewLine & JerseyFolder & txtNewTeamName.Text, "Information", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+
+        Catch ex As Exception
+            ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+
+
+    End Sub
+
+    Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
+        Me.Close()
+    End Sub
+
+    Private Sub btnProfilePicture_Click(sender As Object, e As EventArgs) Handles btnImportProfilePic.Click
+        OpenFileDialog1.Title = "Open OOTP Profile Picture"
+        OpenFileDialog1.Filter = "Image Files (*.png)|*.png"
+        OpenFileDialog1.InitialDirectory = ProfilePicFolder
+        OpenFileDialog1.FileName = ""
+
+        Try
+
+            If OpenFileDialog1.ShowDialog() <> DialogResult.Cancel Then
+                Jersey.ProfilePic = Image.FromFile(OpenFileDialog1.FileName)
+                If Not DoNotLoad Then
+                    pbJersey.Invalidate()
+                End If
+            End If
+        Catch ex As Exception
+            ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    Private Sub btnExtraLayer_Click(sender As Object, e As EventArgs) Handles btnImportLayer.Click
+        OpenFileDialog1.Title = "Import Layer"
+        OpenFileDialog1.Filter = "Image Files (*.png)|*.png"
+        OpenFileDialog1.InitialDirectory = ""
+        OpenFileDialog1.FileName = ""
+        OpenFileDialog1.Multiselect = True
+        Dim i As Integer
+        Try
+
+            If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+
+                ' A new selection replaces any previously imported layers instead of adding to
+                ' them.
+                Jersey.ImportedLayer = Nothing
+                i = 0
+
+                ' LayerCount is the highest index, not the count. Three files give LayerCount
+                ' 2, ImportedLayer(0 To 2) and a displayed total of 3.
+                Jersey.LayerCount = OpenFileDialog1.FileNames.Count - 1
+
+
+                ReDim Jersey.ImportedLayer(Jersey.LayerCount)
+
+                For Each filename As String In OpenFileDialog1.FileNames
+                    Jersey.ImportedLayer(i) = Image.FromFile(filename)
+
+                    i += 1
+                Next
+
+                txtExtraLayers.Text = Jersey.LayerCount + 1
+                ToolStripStatusLabel1.Text = Jersey.LayerCount + 1 & " Layer(s) Added"
+            End If
+            ' This check also runs when the dialog was cancelled.
+            If Not DoNotLoad Then
+                pbJersey.Invalidate()
+            End If
+        Catch ex As Exception
+            ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    Private Sub btnClearAll_Click(sender As Object, e As EventArgs) Handles btnClearAll.Click
+        Dim msg As Integer
+        msg = ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show("Are you sure you want to clear all controls?", "Clear all controls?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        If msg = MsgBoxResult.Yes Then
+            ResetAllControls()
+        End If
+
+    End Sub
+
+
+
+    Private Sub btnUndo_Click(sender As Object, e As EventArgs) Handles btnUndo.Click
+        frmUndoRedoManager.Undo()
+    End Sub
+
+    Private Sub btnRedo_Click(sender As Object, e As EventArgs) Handles btnRedo.Click
+        frmUndoRedoManager.Redo()
+    End Sub
+
+    Private Sub frmUndoRedoManager_CanUndoChanged(ByVal Sender As Object, ByVal CanUndo As Boolean) Handles frmUndoRedoManager.CanUndoChanged
+        btnUndo.Enabled = CanUndo
+    End Sub
+
+    Private Sub frmUndoRedoManager_CanRedoChanged(ByVal Sender As Object, ByVal CanRedo As Boolean) Handles frmUndoRedoManager.CanRedoChanged
+        btnRedo.Enabled = CanRedo
+    End Sub
+
+    Private Sub frmUndoRedoManager_UndoRedoStacksChanged(ByVal Sender As Object) Handles frmUndoRedoManager.UndoRedoStacksChanged
+
+    End Sub
+
+    ''' <summary>
+    ''' Ctrl+Z and Ctrl+Y go through the same handlers as the Undo and Redo buttons.
+    ''' </summary>
+    Private Sub Form1_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        If e.Control Then
+            Select Case e.KeyCode
+                Case Keys.Z
+                    btnUndo_Click(btnUndo, New System.EventArgs())
+                Case Keys.Y
+                    btnRedo_Click(btnRedo, New System.EventArgs())
+            End Select
+        End If
+    End Sub
+
+    Private Sub AboutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutToolStripMenuItem.Click
+        AboutBox1.ShowDialog()
+        AboutBox1.Dispose()
+    End Sub
+
+    Private Sub OptionsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OptionsToolStripMenuItem.Click
+        Options.ShowDialog()
+        Options.Dispose()
+        pbJersey.Invalidate()
+        ToolStripStatusLabel3.Text = "Layer Order: " & Jersey.PaintOrderUsed
+    End Sub
+
+    ''' <summary>
+    ''' Fills indexes 0 to 17, so aPaintFactoryOrder needs at least 18 elements.
+    ''' </summary>
+    Public Sub LoadPaintFactoryOrder()
+        aPaintFactoryOrder(0) = "Base Sleeves"
+        aPaintFactoryOrder(1) = "Short Sleeves"
+        aPaintFactoryOrder(2) = "Collar"
+        aPaintFactoryOrder(3) = "Extra Layer"
+        aPaintFactoryOrder(4) = "Side Panels"
+        aPaintFactoryOrder(5) = "Shoulders"
+        aPaintFactoryOrder(6) = "Pinstripes"
+        aPaintFactoryOrder(7) = "Piping"
+        aPaintFactoryOrder(8) = "V-Neck"
+        aPaintFactoryOrder(9) = "Textures"
+        aPaintFactoryOrder(10) = "Undershirt Sleeves"
+        aPaintFactoryOrder(11) = "Sleeve Stripes"
+        aPaintFactoryOrder(12) = "Miscellaneous"
+        aPaintFactoryOrder(13) = "Sleeve Patches"
+        aPaintFactoryOrder(14) = "Logo"
+        aPaintFactoryOrder(15) = "Text 1"
+        aPaintFactoryOrder(16) = "Text 2"
+        aPaintFactoryOrder(17) = "Buttons"
+    End Sub
+
+
+End Class
+
+''' <summary>
+''' A ListBox whose items can be reordered by dragging. A red line marks the drop point, and a
+''' cursor built from the hand plus the item text follows the pointer.
+''' </summary>
+Public Class listboxEx
+    Inherits ListBox
+
+    Private Const WM_PAINT As Integer = &HF
+    Private Const WM_MOUSEMOVE As Integer = &H200
+    Private _itemDnD As listItem
+    Private itemOver As Integer = -1
+    Private effectCursor As Cursor
+    Private cursorSize As Size
+
+    Public Sub New()
+        DoubleBuffered = True
+    End Sub
+
+    ''' <summary>
+    ''' Drawing happens after the base handler so the marker lands on top of the normal paint.
+    ''' It is redrawn on every WM_PAINT and, during a drag, on every mouse move. The marker sits
+    ''' above the target when dragging upward and below it when dragging downward. No marker
+    ''' appears over the dragged item itself.
+    ''' </summary>
+    Protected Overrides Sub WndProc(ByRef m As Message)
+        MyBase.WndProc(m)
+        'Do your painting...
+        If (m.Msg = WM_MOUSEMOVE And _itemDnD.item IsNot Nothing) OrElse _
+           m.Msg = WM_PAINT Then
+            If itemOver >= 0 AndAlso itemOver < Items.Count AndAlso _
+           _itemDnD.item IsNot Nothing Then
+                Dim IR As Rectangle = GetItemRectangle(itemOver)
+                If _itemDnD.index > itemOver Then
+                    DrawInsertionLine(IR.Left, IR.Right, IR.Top)
+                ElseIf _itemDnD.index < itemOver Then
+                    DrawInsertionLine(IR.Left, IR.Right, IR.Bottom)
+                End If
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Draws the red insertion marker that shows where a dragged item will be dropped.
+    ''' </summary>
+    Private Sub DrawInsertionLine(ByVal X1 As Integer, ByVal X2 As Integer, ByVal Y As Integer)
+        ' Lines drawn through CreateGraphics are not kept. The next repaint wipes them, which
+        ' is why WndProc draws the marker again after each WM_PAINT.
+        Using G As Graphics = CreateGraphics()
+            G.DrawLine(System.Drawing.Pens.Red, X1, Y, X2 - 1, Y)
+            ' Each end gets a small red arrowhead 8 pixels tall and about 7 to 8 pixels wide,
+            ' pointing inward along the line.
+            Dim p1 As Point() = {New Point(X1, Y - 4), New Point(X1 + 7, Y), _
+                                     New Point(X1, Y + 4)}
+            Dim p2 As Point() = {New Point(X2, Y - 4), New Point(X2 - 8, Y), _
+                                     New Point(X2, Y + 4)}
+            G.FillPolygon(Brushes.Red, p1)
+            G.FillPolygon(Brushes.Red, p2)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A press on empty space (index -1) starts no drag.
+    ''' </summary>
+    Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+        MyBase.OnMouseDown(e)
+        If IndexFromPoint(New Point(e.X, e.Y)) = -1 Then
+            Return
+        End If
+        _itemDnD.item = Items(IndexFromPoint(New Point(e.X, e.Y)))
+        _itemDnD.index = IndexFromPoint(New Point(e.X, e.Y))
+        'Create a huge Cursor image (-> Memory)
+        effectCursor = Cursors.Hand
+        Dim rect As Rectangle = GetItemRectangle(_itemDnD.index)
+        ' The extra 17 by 22 pixels leave room for the hand cursor drawn at the top-left. The
+        ' item text starts at (17, 22), below and to the right of the hand.
+        Dim cursorBitmap As Bitmap = New Bitmap(rect.Width + 17, rect.Height + 22)
+        cursorSize = cursorBitmap.Size
+        Dim g As Graphics = Graphics.FromImage(cursorBitmap)
+        g.Clear(Color.FromArgb(250, 250, 250))
+        'Create the Icon from painted image
+        effectCursor.Draw(g, Rectangle.Round(cursorBitmap.GetBounds(GraphicsUnit.Pixel)))
+        g.DrawString(_itemDnD.item.ToString(), Font, New SolidBrush(SystemColors.Highlight), 17, 22)
+        ' Every pixel of exactly RGB 250,250,250 becomes transparent, including any in the
+        ' hand image or the text.
+        cursorBitmap.MakeTransparent(Color.FromArgb(250, 250, 250))
+        effectCursor = CreateCursor(cursorBitmap)
+        itemOver = -1
+        Cursor = effectCursor
+    End Sub
+
+    ''' <summary>
+    ''' Outside the client area the marker is cleared and itemOver becomes -1, so releasing
+    ''' there leaves the list unchanged.
+    ''' </summary>
+    Protected Overrides Sub OnMouseMove(e As MouseEventArgs)
+        MyBase.OnMouseMove(e)
+        If _itemDnD.item Is Nothing Then
+            Return
+        End If
+        'Make the Cursor visible also outside the ListArea
+        If Not ClientRectangle.Contains(e.Location) Then
+            itemOver = -1
+            Cursor = Cursors.Default
+            Invalidate()
+            Return
+        Else
+            Cursor = effectCursor
+            ' X is fixed at 0 so only the vertical position picks the target row. A point
+            ' below the last item gives -1, and releasing there cancels the move.
+            itemOver = IndexFromPoint(New Point(0, e.Y))
+            Invalidate()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Moves the item with Remove and then Insert at itemOver. The index is counted after the
+    ''' removal. Example: dragging B over E in A,B,C,D,E gives A,C,D,E,B, matching the marker
+    ''' drawn under E. Dragging D over A gives D,A,B,C,E, matching the marker above A.
+    ''' </summary>
+    Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
+        MyBase.OnMouseUp(e)
+        If _itemDnD.item Is Nothing Then
+            Return
+        End If
+        Try
+            'Do not move the item
+            If itemOver = -1 Then
+                _itemDnD = New listItem()
+                Cursor = Cursors.[Default]
+                Return
+            End If
+            'Drop the item in a new location
+            If _itemDnD.item IsNot Items(itemOver) Then
+                Items.Remove(_itemDnD.item)
+                Items.Insert(itemOver, _itemDnD.item)
+            End If
+            SelectedIndex = itemOver
+            Invalidate()
+        Finally
+            _itemDnD = New listItem()
+            Cursor = Cursors.[Default]
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' item = Nothing means no drag is in progress. Assigning New listItem() resets both fields
+    ''' at once.
+    ''' </summary>
+    Private Structure listItem
+#Region "Fields"
+
+        Public index As Integer
+        Public item As Object
+
+#End Region
+    End Structure
+
+#Region "Cursor for ItemMove"
+
+    ''' <summary>
+    ''' Builds a cursor from the bitmap with its hotspot at the top-left pixel (0, 0). fIcon =
+    ''' False makes Windows treat the result as a cursor, not an icon. The same bitmap supplies
+    ''' both the mask and the colour handles.
+    ''' </summary>
+    Public Function CreateCursor(ByVal bmp As Bitmap) As Cursor
+        Dim ptr As IntPtr
+        Dim tmp As New IconInfo()
+        tmp.xHotspot = 0
+        tmp.yHotspot = 0
+        tmp.fIcon = False
+        tmp.hbmMask = bmp.GetHbitmap()
+        tmp.hbmColor = bmp.GetHbitmap()
+        ptr = Marshal.AllocHGlobal(Marshal.SizeOf(tmp))
+        Marshal.StructureToPtr(tmp, ptr, True)
+        Dim cursorHandle As IntPtr = CreateIconIndirect(ptr)
+        DestroyIcon(ptr)
+        ' CreateIconIndirect makes its own copies of both bitmaps, so the two GDI handles from
+        ' GetHbitmap can be deleted as soon as the cursor exists.
+        DeleteObject(tmp.hbmMask)
+        DeleteObject(tmp.hbmColor)
+        Return New Cursor(cursorHandle)
+    End Function
+
+#Region "Notwendige Api-Konstanten bzw. Strukturen"
+
+    ''' <summary>
+    ''' Field order and types follow the Win32 ICONINFO layout that StructureToPtr writes out.
+    ''' The Boolean goes out as a 4-byte BOOL and is followed by two 32-bit hotspot values and
+    ''' two handles. Reordering or retyping a field breaks CreateIconIndirect.
+    ''' </summary>
+    Private Structure IconInfo
+        Public fIcon As Boolean
+        Public xHotspot As Integer
+        Public yHotspot As Integer
+        Public hbmMask As IntPtr
+        Public hbmColor As IntPtr
+    End Structure
+
+#End Region
+
+#Region "Notwendige Win-Api-Funktionen"
+
+    <DllImport("user32.dll")> _
+    Private Shared Function CreateIconIndirect(ByVal iconInfo As IntPtr) As IntPtr
+    End Function
+
+    <DllImport("user32.dll", CharSet:=CharSet.Auto)> _
+    Public Shared Function DestroyIcon(ByVal handle As IntPtr) As Boolean
+    End Function
+
+    <DllImport("gdi32.dll")> _
+    Public Shared Function DeleteObject(ByVal hObject As IntPtr) As Boolean
+    End Function
+
+#End Region
+
+#End Region
+
+End Class

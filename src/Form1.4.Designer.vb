@@ -1,0 +1,54 @@
+Partial Class Form1
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents pbJersey As System.Windows.Forms.PictureBox
+    Friend WithEvents KryptonManager1 As ComponentFactory.Krypton.Toolkit.KryptonManager
+    Friend WithEvents KryptonPalette1 As ComponentFactory.Krypton.Toolkit.KryptonPalette
+    Friend WithEvents KryptonPanel1 As ComponentFactory.Krypton.Toolkit.KryptonPanel
+    Friend WithEvents pbLogo As System.Windows.Forms.PictureBox
+    Friend WithEvents btnAddImage As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents gbSource As ComponentFactory.Krypton.Toolkit.KryptonGroupBox
+    Friend WithEvents chkFromFont As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
+    Friend WithEvents chkFromImage As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
+    Friend WithEvents btnFont As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents lblFont As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents txtSelectedFont As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents lblText As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents txtText As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents gbSelectColors As ComponentFactory.Krypton.Toolkit.KryptonGroupBox
+    Friend WithEvents dbSelectColorItem As ComponentFactory.Krypton.Toolkit.KryptonDropButton
+    Friend WithEvents KryptonContextMenu1 As ComponentFactory.Krypton.Toolkit.KryptonContextMenu
+    Friend WithEvents KryptonContextMenuRadioButton1 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton2 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton3 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton4 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton5 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton6 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton7 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton8 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton9 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton10 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton11 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton12 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton13 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton14 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton15 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton16 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton17 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton18 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton19 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton20 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton21 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton22 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuRadioButton23 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonColorButton1 As ComponentFactory.Krypton.Toolkit.KryptonColorButton
+    Friend WithEvents lblOutline2 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents nudOutlineSize2 As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
+    Friend WithEvents lblOutline1 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents nudOutlineSize1 As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
+    Friend WithEvents lblOrientation As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents nudAngle As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
+    Friend WithEvents lblAngle As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents lblSpacing As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents nudLetterSpacing As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
+End Class
