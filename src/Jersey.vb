@@ -1,9 +1,9 @@
 Partial Module Jersey
     Public JerseyCenterRect As Rectangle
-    Public aPaintOrder() As String
-    Public aPaintFactoryOrder() As String
-    Public aPaintDefaultOrder() As String
-    Public aPaintTemplateOrder() As String
+    Public aPaintOrder(17) As String
+    Public aPaintFactoryOrder(17) As String
+    Public aPaintDefaultOrder(17) As String
+    Public aPaintTemplateOrder(17) As String
     Public PaintOrderUsed As String
 
     Public TempTeamName, TeamNamePath As String
