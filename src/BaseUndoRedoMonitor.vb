@@ -43,7 +43,7 @@ Public MustInherit Class BaseUndoRedoMonitor
     '' for your change.
     Public MustOverride Function Monitor(ByVal AControl As Control) As Boolean
     ''' <summary>
-    ''' Hands the command straight to the manager. Every monitor shown here passes ctUndo.
+    ''' Hands the command straight to the manager. Every monitor shown here passes UndoCommand.
     ''' </summary>
     Public Sub AddCommand(ByVal UndoRedoCommandType As UndoRedoCommandType, _
                           ByVal UndoRedoCommand As BaseUndoRedoCommand)

@@ -14,6 +14,9 @@ Module CustomFont
             If (_pfc Is Nothing) Then
                 LoadFont()
             End If
+            ' Mono's System.Drawing draws no glyphs from a memory font (boxes at a wrong size), so
+            ' there the family is taken by its name from the installed fonts.
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then Return New Font(_pfc.Families(0).Name, Size, style)
             Return New Font(_pfc.Families(0), Size, style)
         End Get
     End Property

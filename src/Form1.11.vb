@@ -135,9 +135,9 @@ Partial Public Class Form1
                 KryptonContextMenuRadioButton12.Checked = True
             Case "Bi-Color"
                 Jersey.selPinstripes = 3
-                Jersey.selColor = 12
+                Jersey.selColor = 7
                 KryptonColorButton1.Text = "Pinstripes (Thin) Color"
-                KryptonColorButton1.SelectedColor = Jersey.c12
+                KryptonColorButton1.SelectedColor = Jersey.c7
                 dbSelectColorItem.Text = "Pinstripes (Thin)"
                 KryptonContextMenuRadioButton7.Enabled = True
                 KryptonContextMenuRadioButton12.Enabled = True

@@ -351,6 +351,121 @@ Partial Class Form1
 
     End Sub
 
+    ''' <summary>
+    ''' Puts the form back as the start leaves it. The controls get the designer's values first,
+    ''' through their handlers, which also set the enabled states; then the design gets the values
+    ''' its modules start with, so that, as at the start, the parts the combos show are not yet
+    ''' applied; then Form1_Load does the rest of the start.
+    ''' </summary>
+    Public Sub ResetAllControls()
+        DoNotLoad = True
+        chkFromFont.Checked = False
+        chkFromImage.Checked = True
+        txtTeamName.Text = "Enter Team Name"
+        nudWordmarkAngle.Value = 0
+        Slider1.Value = 0
+        Slider2.Value = 0
+        Slider3.Value = 0
+        txtText.Text = "JERSEY"
+        txtText2.Text = "CREATOR"
+        txtSelectedFont.Text = "Arial Black"
+        txtSelectedFont2.Text = "Arial Black"
+        nudOutlineSize1.Value = 0
+        nudOutlineSize2.Value = 0
+        nudOutlineSize1_2.Value = 0
+        nudOutlineSize2_2.Value = 0
+        nudAngle.Value = 352
+        nudAngle2.Value = 352
+        nudLetterSpacing.Value = 77
+        nudLetterSpacing2.Value = 77
+        cboTextPath.Text = "Curved"
+        cboTextPath2.Text = "Curved"
+        chkUseSwash.Checked = False
+        txtSwashLetter.Text = "X"
+        chkLockSwash.Checked = False
+        chkShadingLight.Checked = False
+        chkShadingDark.Checked = True
+        chkTexturesLight.Checked = False
+        chkTexturesDark.Checked = True
+        chkUseShortSleeves.Checked = True
+        cboPinstripes.Text = "Thin"
+        cboPiping.Text = "Double #1 2px"
+        cboV_Neck.Text = "None"
+        cboSleeveStripes.Text = "Single 2 2px"
+        cboMiscellaneous.Text = "None"
+        cboShoulders.Text = "None"
+        cboSidePanels.Text = "None"
+        cboShading.Text = "Shading 1"
+        cboShadows.Text = "None"
+        cboTextures.Text = "Cotton"
+        cboButtons.Text = "With Gap 1"
+        tbShadingLight.Value = 15
+        tbShadingDark.Value = 50
+        tbTexturesLight.Value = 50
+        tbTexturesDark.Value = 50
+        tbShadows.Value = 30
+        tbButtons.Value = 40
+        chkUseProfilePic.Checked = True
+        chkUseExtraLayer.Checked = False
+        txtExtraLayers.Text = "0"
+        chkUseLeftPatch.Checked = False
+        chkUseRightPatch.Checked = False
+        tbResizeLeftPatch.Value = 0
+        tbResizeRightPatch.Value = 0
+        nudLeftPatchAngle.Value = 0
+        nudRightPatchAngle.Value = 0
+        rdoNudgeImage.Checked = True
+        ToolStripStatusLabel1.Text = ""
+
+        ' The design as its modules hold it before anything sets it.
+        c1 = Color.Empty : c2 = Color.Empty : c3 = Color.Empty : c4 = Color.Empty : c5 = Color.Empty : c6 = Color.Empty
+        c7 = Color.Empty : c8 = Color.Empty : c9 = Color.Empty : c10 = Color.Empty : c11 = Color.Empty : c12 = Color.Empty
+        c13 = Color.Empty : c14 = Color.Empty : c15 = Color.Empty : c16 = Color.Empty : c17 = Color.Empty : c18 = Color.Empty
+        c19 = Color.Empty : c20 = Color.Empty : c21 = Color.Empty : c22 = Color.Empty : c23 = Color.Empty : c24 = Color.Empty
+        c25 = Color.Empty : c26 = Color.Empty
+        ' The colour button edits Front/Back, as cboMiscellaneous_SelectedIndexChanged leaves it at the
+        ' start.
+        selColor = 1
+        KryptonContextMenuRadioButton1.Checked = True
+        KryptonColorButton1.Text = "Front/Back Color"
+        KryptonColorButton1.SelectedColor = c1
+        dbSelectColorItem.Text = "Front/Back"
+        selPinstripes = 0 : selPiping = 0 : selV_Neck = 0 : selSleeveStripes = 0 : selMisc = 0 : selShoulders = 0
+        selSidePanels = 0 : selShading = 0 : selShadows = 0 : selTexture = 0 : selButtons = 0 : UseShortSleeves = False
+        imgOpacityLight = 0 : imgOpacityDark = 0 : TextureOpacityLight = 0 : TextureOpacityDark = 0 : ShadowOpacity = 0 : ButtonsOpacity = 0
+        selFontStyle = FontStyle.Regular : selFontStyle2 = FontStyle.Regular
+        FontOutlineSize1 = 0 : FontOutlineSize2 = 0 : FontOutlineSize1_2 = 0 : FontOutlineSize2_2 = 0
+        WordmarkAngle = 0 : selTextAngle = 0 : selTextAngle2 = 0 : LetterSpacePercentage = 0 : LetterSpacePercentage2 = 0
+        strText = "" : strText2 = "" : strSwash = "" : selTextPath = 0 : selTextPath2 = 0
+        noText = False : noText2 = False : noSwash = False : UseSwash = False : LockSwash = False
+        UseProfilePic = False : ProfilePic = Nothing
+        UseExtraLayer = False : LayerCount = 0 : ImportedLayer = Nothing
+        SleevePatchLeftAngle = 0 : SleevePatchRightAngle = 0
+        oBitmap = Nothing
+
+        ' The ten logo slots of module Resize, empty as at the start.
+        originalLogo1 = Nothing : curLogo = Nothing : logoLocation = Rectangle.Empty : newX = 0 : newY = 0 : bmpW = 0 : bmpH = 0 : newWidth = 0 : newHeight = 0
+        originalLogo2 = Nothing : curLogo2 = Nothing : logoLocation2 = Rectangle.Empty : newX2 = 0 : newY2 = 0 : bmpW2 = 0 : bmpH2 = 0 : newWidth2 = 0 : newHeight2 = 0
+        originalLogo3 = Nothing : curLogo3 = Nothing : logoLocation3 = Rectangle.Empty : newX3 = 0 : newY3 = 0 : bmpW3 = 0 : bmpH3 = 0 : newWidth3 = 0 : newHeight3 = 0
+        originalLogo4 = Nothing : curLogo4 = Nothing : logoLocation4 = Rectangle.Empty : newX4 = 0 : newY4 = 0 : bmpW4 = 0 : bmpH4 = 0 : newWidth4 = 0 : newHeight4 = 0
+        originalLogo5 = Nothing : curLogo5 = Nothing : logoLocation5 = Rectangle.Empty : newX5 = 0 : newY5 = 0 : bmpW5 = 0 : bmpH5 = 0 : newWidth5 = 0 : newHeight5 = 0
+        originalLogo6 = Nothing : curLogo6 = Nothing : logoLocation6 = Rectangle.Empty : newX6 = 0 : newY6 = 0 : bmpW6 = 0 : bmpH6 = 0 : newWidth6 = 0 : newHeight6 = 0
+        originalLogo7 = Nothing : curLogo7 = Nothing : logoLocation7 = Rectangle.Empty : newX7 = 0 : newY7 = 0 : bmpW7 = 0 : bmpH7 = 0 : newWidth7 = 0 : newHeight7 = 0
+        originalLogo8 = Nothing : curLogo8 = Nothing : logoLocation8 = Rectangle.Empty : newX8 = 0 : newY8 = 0 : bmpW8 = 0 : bmpH8 = 0 : newWidth8 = 0 : newHeight8 = 0
+        originalLogo9 = Nothing : curLogo9 = Nothing : logoLocation9 = Rectangle.Empty : newX9 = 0 : newY9 = 0 : bmpW9 = 0 : bmpH9 = 0 : newWidth9 = 0 : newHeight9 = 0
+        originalLogo10 = Nothing : curLogo10 = Nothing : logoLocation10 = Rectangle.Empty : newX10 = 0 : newY10 = 0 : bmpW10 = 0 : bmpH10 = 0 : newWidth10 = 0 : newHeight10 = 0
+
+        ' A template's layer order goes with its design.
+        Array.Clear(aPaintTemplateOrder, 0, aPaintTemplateOrder.Length)
+        UseTemplateOrder = False
+
+        ' The rest as the start sets it: a new undo manager (the changes above are not undoable),
+        ' the layer order, the options, the fonts, the wordmark slot, and the repaint.
+        Form1_Load(Me, New System.EventArgs())
+        btnUndo.Enabled = False
+        btnRedo.Enabled = False
+    End Sub
+
 
 
     Private Sub btnUndo_Click(sender As Object, e As EventArgs) Handles btnUndo.Click

@@ -28,6 +28,7 @@ Partial Public Class Form1
         ' leaves jc_mark as it was. Image.FromFile keeps the file locked while the image is in
         ' use.
         If My.Computer.FileSystem.FileExists("jc_mark.png") Then jc_mark = Image.FromFile("jc_mark.png")
+        setDefaultFonts()
         ' Runs after getOptions, so the logo is rebuilt at scale 1 with the WordmarkAngle in
         ' effect at that point.
         scaleImage(originalLogo1, 1, WordmarkAngle)
@@ -37,6 +38,13 @@ Partial Public Class Form1
         ToolTip1.SetToolTip(txtSwashLetter.TextBox, ToolTip1.GetToolTip(txtSwashLetter))
         DoNotLoad = False
         pbJersey.Invalidate()
+    End Sub
+    'Default fonts
+    Private Sub setDefaultFonts() 'The fonts the form shows, and the swash font.
+        selFontSize = 72
+        selFont = New Font(txtSelectedFont.Text, selFontSize)
+        selFont2 = New Font(txtSelectedFont2.Text, selFontSize)
+        SwashFont = CustomFont.GetInstance(selFontSize, FontStyle.Regular)
     End Sub
     Private Sub Form1_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' FormIsLoaded becomes True only once the form is on screen, after Load has finished.

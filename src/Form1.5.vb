@@ -575,9 +575,9 @@ Partial Public Class Form1
                     KryptonContextMenuRadioButton12.Checked = True
                 Case "Bi-Color"
                     selPinstripes = 3
-                    selColor = 12
+                    selColor = 7
                     KryptonColorButton1.Text = "Pinstripes (Thin) Color"
-                    KryptonColorButton1.SelectedColor = c12
+                    KryptonColorButton1.SelectedColor = c7
                     dbSelectColorItem.Text = "Pinstripes (Thin)"
                     ' Both pinstripe color items stay enabled for "Bi-Color", so either slot can
                     ' be picked from the menu.

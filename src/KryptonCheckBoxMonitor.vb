@@ -29,7 +29,7 @@ Public Class KryptonCheckBoxMonitor
         ' Toggling back to the starting state before leaving records nothing. The command keeps
         ' the state from Enter, the one to go back to.
         If Not Data = NewText Then
-            Me.AddCommand(UndoRedoCommandType.ctUndo, _
+            Me.AddCommand(UndoRedoCommandType.UndoCommand, _
                           New KryptonCheckBoxUndoRedoCommand(Me, _
                                                              CType(sender, Control), _
                                                              Data))

@@ -207,7 +207,7 @@ Public Class KryptonColorButtonMonitor
             ' adds no step.
             If Not Data.OriginalColor = CType(sender, KryptonColorButton).SelectedColor Then
                 ' The command receives the slot index and both colours in Data.
-                Me.AddCommand(UndoRedoCommandType.ctUndo, _
+                Me.AddCommand(UndoRedoCommandType.UndoCommand, _
                               New KryptonColorButtonUndoRedoCommand(Me, _
                                                                     CType(sender, Control), _
                                                                     Data))

@@ -392,3 +392,13 @@ Public Class KryptonColorButtonUndoRedoCommand
 #End Region
 
 End Class
+
+''' <summary>
+''' One colour slot change: the zero-based slot in Item, the colour before and after. A value type,
+''' so each command keeps its own copy of the monitor's Data.
+''' </summary>
+Public Structure KryptonColorButtonUndoRedoData
+    Public Item As Integer
+    Public OriginalColor As Color
+    Public NewColor As Color
+End Structure

@@ -28,7 +28,7 @@ Public Class KryptonComboBoxMonitor
         ' String.Equals is ordinal and case-sensitive, so changing "Red" to "red" counts as a
         ' change. The command gets the text from Enter, the value to go back to.
         If Not String.Equals(NewText, Data) Then
-            Me.AddCommand(UndoRedoCommandType.ctUndo, _
+            Me.AddCommand(UndoRedoCommandType.UndoCommand, _
                           New KryptonComboBoxUndoRedoCommand(Me, _
                                                              CType(sender, Control), _
                                                              Data))

@@ -29,7 +29,7 @@ Public Class KryptonNumericUpDownMonitor
         ' Two texts that show the same number differently count as a change. The command gets the
         ' text from Enter, the value to restore.
         If Not String.Equals(NewText, Data) Then
-            Me.AddCommand(UndoRedoCommandType.ctUndo, _
+            Me.AddCommand(UndoRedoCommandType.UndoCommand, _
                           New KryptonNumericUpDownUndoRedoCommand(Me, _
                                                              CType(sender, Control), _
                                                              Data))

@@ -27,7 +27,7 @@ Public Class KryptonRadioButtonMonitor
     Private Sub Control_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
         If Not Me.isPerformingUndoRedo Then
             If CType(sender, KryptonRadioButton).Checked Then
-                Me.AddCommand(UndoRedoCommandType.ctUndo, _
+                Me.AddCommand(UndoRedoCommandType.UndoCommand, _
                               New KryptonRadioButtonUndoRedoCommand(Me, _
                                                                     CType(sender, Control), _
                                                                     Data))

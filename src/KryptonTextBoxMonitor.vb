@@ -28,7 +28,7 @@ Public Class KryptonTextBoxMonitor
         ' The comparison is ordinal and case-sensitive. Typing and then restoring the same text
         ' before leaving records nothing.
         If Not String.Equals(NewText, Data) Then
-            Me.AddCommand(UndoRedoCommandType.ctUndo, _
+            Me.AddCommand(UndoRedoCommandType.UndoCommand, _
                           New KryptonTextBoxUndoRedoCommand(Me, _
                                                             CType(sender, Control), _
                                                             Data))

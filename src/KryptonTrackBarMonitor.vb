@@ -30,7 +30,7 @@ Public Class KryptonTrackBarMonitor
         ' The two values are compared in their string form. Dragging away and back to the starting
         ' value before leaving records nothing. The command gets the value from Enter.
         If Not String.Equals(NewText, Data) Then
-            Me.AddCommand(UndoRedoCommandType.ctUndo, _
+            Me.AddCommand(UndoRedoCommandType.UndoCommand, _
                           New KryptonTrackBarUndoRedoCommand(Me, _
                                                              CType(sender, Control), _
                                                              Data))

@@ -205,7 +205,7 @@ Public Class gEyeDropperMonitor
             ' Compared with the colour from the last press. Leaving without a change adds no step.
             ' The command receives the slot index and both colours.
             If Not Data.OriginalColor = CType(sender, gEyeDropper).SelectedColor Then
-                Me.AddCommand(UndoRedoCommandType.ctUndo, _
+                Me.AddCommand(UndoRedoCommandType.UndoCommand, _
                               New gEyeDropperUndoRedoCommand(Me, _
                                                         CType(sender, Control), Data))
             End If

@@ -9,7 +9,7 @@ Public Class gEyeDropperUndoRedoCommand
     ''' <param name="AMonitorControl">Instance of gEyeDropper control that is being monitored.</param>
     Public Sub New(AUndoMonitor As BaseUndoRedoMonitor, AMonitorControl As System.Windows.Forms.Control)
         ' No data is passed with this overload. Data reads UndoRedoData from the base, and while
-        ' that is Nothing, Undo, Redo and CommandAsText throw.
+        ' that is Nothing, Undo, Redo and CommandAsText work on an empty data value.
         MyBase.New(AUndoMonitor, AMonitorControl)
     End Sub
 
@@ -38,9 +38,7 @@ Public Class gEyeDropperUndoRedoCommand
         Get
             Dim AData As Object = UndoRedoData
 
-            ' Nothing passes through unchanged. Undo, Redo, GetCurrentStateData and CommandAsText
-            ' all dereference the result, so with UndoRedoData Nothing each of them throws
-            ' NullReferenceException.
+            ' Nothing gives the empty data value (slot 0, empty colours).
             If (AData Is Nothing) Then
                 Return Nothing
             Else
@@ -57,8 +55,7 @@ Public Class gEyeDropperUndoRedoCommand
     Private Function GetCurrentStateData() As gEyeDropperUndoRedoData
         ' Builds a new data object from the stored Item, OriginalColor and NewColor rather than
         ' from the live eyedropper. The base therefore gets a separate object carrying the same
-        ' values on every call, whether it is taken before or after the UI changes. Throws
-        ' NullReferenceException when Data is Nothing.
+        ' values on every call, whether it is taken before or after the UI changes.
         Dim c As New gEyeDropperUndoRedoData()
         c.Item = Data.Item
         c.OriginalColor = Data.OriginalColor
@@ -427,7 +424,17 @@ Public Class gEyeDropperUndoRedoCommand
     Public Overrides Function CommandAsText() As String
         ' The text always shows OriginalColor and the zero-based Item, for both undo and redo. For
         ' example, the slot picked through radio button 5 reads "Item 4: " followed by the
-        ' colour's ToString text. Throws NullReferenceException when Data is Nothing.
+        ' colour's ToString text.
         Return String.Format("Item {0}: {1}", Data.Item, Data.OriginalColor)
     End Function
 End Class
+
+''' <summary>
+''' One colour slot change made with the eye dropper: the zero-based slot in Item, the colour
+''' before and after. A value type, so each command keeps its own copy of the monitor's Data.
+''' </summary>
+Public Structure gEyeDropperUndoRedoData
+    Public Item As Integer
+    Public OriginalColor As Color
+    Public NewColor As Color
+End Structure

@@ -996,6 +996,207 @@ Module modFileIO
     End Sub
 
     ''' <summary>
+    ''' Reads TemplateName.xml in TemplatePath back into what saveTemplateXML wrote it from. Values
+    ''' of Form1's controls go back into the controls, whose handlers then set the design, so a
+    ''' control already showing the saved value stays as it is. The rectangles and images go back
+    ''' into the logo slots; scaleImage places each image again inside its rectangle when its
+    ''' slider or handler next scales it.
+    ''' </summary>
+    Public Sub getTemplate()
+        Dim i As Integer
+        Dim swashLocation As Rectangle, swashBox As Integer
+
+        Try
+            Using reader As New XmlTextReader(TemplatePath & TemplateName & ".xml")
+                reader.XmlResolver = Nothing
+                While reader.Read()
+                    Select Case reader.NodeType
+                        Case XmlNodeType.Element
+                            ' ReadElementContentAsString undoes the escaping WriteString applied
+                            ' (an "&" in a team name) and leaves the reader on the node after the
+                            ' end tag, as ReadInnerXml does in getOptions.
+                            If (reader.Name = "TempTeamName") Then Form1.txtTeamName.Text = reader.ReadElementContentAsString()
+
+                            getSlot(reader, "logoLocation", logoLocation, newWidth, newHeight)
+                            getSlot(reader, "logoLocation2", logoLocation2, newWidth2, newHeight2)
+                            getSlot(reader, "logoLocation3", logoLocation3, newWidth3, newHeight3)
+                            getSlot(reader, "logoLocation4", logoLocation4, newWidth4, newHeight4)
+                            getSlot(reader, "logoLocation5", logoLocation5, newWidth5, newHeight5)
+                            getSlot(reader, "logoLocation6", logoLocation6, newWidth6, newHeight6)
+                            getSlot(reader, "logoLocation7", swashLocation, swashBox, swashBox)
+                            getSlot(reader, "logoLocation8", logoLocation8, newWidth8, newHeight8)
+                            getSlot(reader, "logoLocation9", logoLocation9, newWidth9, newHeight9)
+                            getSlot(reader, "logoLocation10", logoLocation10, newWidth10, newHeight10)
+
+                            If (reader.Name = "fromImage") Then Form1.chkFromImage.Checked = reader.ReadElementContentAsString()
+                            If (reader.Name = "fromFont") Then Form1.chkFromFont.Checked = reader.ReadElementContentAsString()
+                            If (reader.Name = "WordmarkAngle") Then
+                                WordmarkAngle = reader.ReadElementContentAsString()
+                                Form1.nudWordmarkAngle.Value = WordmarkAngle
+                            End If
+                            If (reader.Name = "Wordmark") Then
+                                originalLogo1 = getImage(reader.ReadElementContentAsString())
+                                If originalLogo1 IsNot Nothing Then Form1.pbLogo.Image = originalLogo1
+                            End If
+
+                            If (reader.Name = "selProfilePic") Then Form1.chkUseProfilePic.CheckState = reader.ReadElementContentAsString()
+                            If (reader.Name = "Profile_Pic") Then ProfilePic = getImage(reader.ReadElementContentAsString())
+                            If (reader.Name = "selExtraLayer") Then Form1.chkUseExtraLayer.CheckState = reader.ReadElementContentAsString()
+                            If (reader.Name = "layerCount") Then LayerCount = reader.ReadElementContentAsString()
+                            ' Only a template with imported layers has images here, Extra_Layer0 to
+                            ' Extra_Layer(layerCount); the array is sized at the first of them.
+                            For i = 0 To LayerCount
+                                If (reader.Name = "Extra_Layer" & i) Then
+                                    Dim layer As Bitmap = getImage(reader.ReadElementContentAsString())
+                                    If layer IsNot Nothing Then
+                                        If i = 0 Then ReDim ImportedLayer(LayerCount)
+                                        ImportedLayer(i) = layer
+                                        Form1.txtExtraLayers.Text = LayerCount + 1
+                                    End If
+                                End If
+                            Next
+
+                            If (reader.Name = "UseLeftPatch") Then Form1.chkUseLeftPatch.CheckState = reader.ReadElementContentAsString()
+                            If (reader.Name = "UseRightPatch") Then Form1.chkUseRightPatch.CheckState = reader.ReadElementContentAsString()
+                            If (reader.Name = "SleevePatchLeft") Then originalLogo2 = getImage(reader.ReadElementContentAsString())
+                            If (reader.Name = "SleevePatchRight") Then originalLogo3 = getImage(reader.ReadElementContentAsString())
+
+                            ' ConvertFromString reads the text with the current culture, as
+                            ' ConvertToString wrote it.
+                            If (reader.Name = "Color1") Then c1 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color2") Then c2 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color3") Then c3 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color4") Then c4 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color5") Then c5 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color6") Then c6 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color7") Then c7 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color8") Then c8 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color9") Then c9 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color10") Then c10 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color11") Then c11 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color12") Then c12 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color13") Then c13 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color14") Then c14 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color15") Then c15 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color16") Then c16 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color17") Then c17 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color18") Then c18 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color19") Then c19 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color20") Then c20 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color21") Then c21 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color22") Then c22 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color23") Then c23 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color24") Then c24 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color25") Then c25 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+                            If (reader.Name = "Color26") Then c26 = colorConv.ConvertFromString(reader.ReadElementContentAsString())
+
+                            If (reader.Name = "FontOutlineSize1") Then Form1.nudOutlineSize1.Value = reader.ReadElementContentAsString()
+                            If (reader.Name = "FontOutlineSize2") Then Form1.nudOutlineSize2.Value = reader.ReadElementContentAsString()
+                            If (reader.Name = "FontOutlineSize1_2") Then Form1.nudOutlineSize1_2.Value = reader.ReadElementContentAsString()
+                            If (reader.Name = "FontOutlineSize2_2") Then Form1.nudOutlineSize2_2.Value = reader.ReadElementContentAsString()
+                            If (reader.Name = "selTextAngle") Then Form1.nudAngle.Value = reader.ReadElementContentAsString()
+                            If (reader.Name = "selTextAngle2") Then Form1.nudAngle2.Value = reader.ReadElementContentAsString()
+                            If (reader.Name = "LetterSpacePercentage") Then Form1.nudLetterSpacing.Value = reader.ReadElementContentAsString()
+                            If (reader.Name = "LetterSpacePercentage2") Then Form1.nudLetterSpacing2.Value = reader.ReadElementContentAsString()
+                            If (reader.Name = "selFontSize") Then selFontSize = reader.ReadElementContentAsString()
+                            ' The text boxes only show the font names; the fonts drawn are set
+                            ' here, as the font dialog sets them.
+                            If (reader.Name = "selFont") Then
+                                Form1.txtSelectedFont.Text = reader.ReadElementContentAsString()
+                                selFont = New Font(Form1.txtSelectedFont.Text, selFontSize)
+                            End If
+                            If (reader.Name = "selFont2") Then
+                                Form1.txtSelectedFont2.Text = reader.ReadElementContentAsString()
+                                selFont2 = New Font(Form1.txtSelectedFont2.Text, selFontSize)
+                            End If
+                            If (reader.Name = "strLetter") Then Form1.txtText.Text = reader.ReadElementContentAsString()
+                            If (reader.Name = "strLetter2") Then Form1.txtText2.Text = reader.ReadElementContentAsString()
+                            If (reader.Name = "selTextPath") Then Form1.cboTextPath.Text = reader.ReadElementContentAsString()
+                            If (reader.Name = "selTextPath2") Then Form1.cboTextPath2.Text = reader.ReadElementContentAsString()
+                            If (reader.Name = "UseSwash") Then Form1.chkUseSwash.CheckState = reader.ReadElementContentAsString()
+                            If (reader.Name = "strSwash") Then Form1.txtSwashLetter.Text = reader.ReadElementContentAsString()
+                            If (reader.Name = "lockSwash") Then Form1.chkLockSwash.CheckState = reader.ReadElementContentAsString()
+
+                            If (reader.Name = "selPinstripes") Then Form1.cboPinstripes.Text = reader.ReadElementContentAsString()
+                            If (reader.Name = "selPiping") Then Form1.cboPiping.Text = reader.ReadElementContentAsString()
+                            If (reader.Name = "selV_Neck") Then Form1.cboV_Neck.Text = reader.ReadElementContentAsString()
+                            If (reader.Name = "selSleeveStripes") Then Form1.cboSleeveStripes.Text = reader.ReadElementContentAsString()
+                            If (reader.Name = "selMisc") Then Form1.cboMiscellaneous.Text = reader.ReadElementContentAsString()
+                            If (reader.Name = "selShoulders") Then Form1.cboShoulders.Text = reader.ReadElementContentAsString()
+                            If (reader.Name = "selSidePanels") Then Form1.cboSidePanels.Text = reader.ReadElementContentAsString()
+                            If (reader.Name = "selShading") Then Form1.cboShading.Text = reader.ReadElementContentAsString()
+                            If (reader.Name = "selShadingLight") Then Form1.chkShadingLight.CheckState = reader.ReadElementContentAsString()
+                            If (reader.Name = "selShadingDark") Then Form1.chkShadingDark.CheckState = reader.ReadElementContentAsString()
+                            If (reader.Name = "selShadows") Then Form1.cboShadows.Text = reader.ReadElementContentAsString()
+                            If (reader.Name = "selTextures") Then Form1.cboTextures.Text = reader.ReadElementContentAsString()
+                            If (reader.Name = "selTexturesLight") Then Form1.chkTexturesLight.CheckState = reader.ReadElementContentAsString()
+                            If (reader.Name = "selTexturesDark") Then Form1.chkTexturesDark.CheckState = reader.ReadElementContentAsString()
+                            If (reader.Name = "selButtons") Then Form1.cboButtons.Text = reader.ReadElementContentAsString()
+                            If (reader.Name = "selShortSleeves") Then Form1.chkUseShortSleeves.CheckState = reader.ReadElementContentAsString()
+                            If (reader.Name = "imgOpacityLight") Then Form1.tbShadingLight.Value = reader.ReadElementContentAsString()
+                            If (reader.Name = "imgOpacityDark") Then Form1.tbShadingDark.Value = reader.ReadElementContentAsString()
+                            If (reader.Name = "textureOpacityLight") Then Form1.tbTexturesLight.Value = reader.ReadElementContentAsString()
+                            If (reader.Name = "textureOpacityDark") Then Form1.tbTexturesDark.Value = reader.ReadElementContentAsString()
+                            If (reader.Name = "shadowOpacity") Then Form1.tbShadows.Value = reader.ReadElementContentAsString()
+                            If (reader.Name = "buttonsOpacity") Then Form1.tbButtons.Value = reader.ReadElementContentAsString()
+                            ' The patch images are read by now, so the size and angle handlers
+                            ' scale them.
+                            If (reader.Name = "SleevePatchLeftSize") Then Form1.tbResizeLeftPatch.Value = reader.ReadElementContentAsString()
+                            If (reader.Name = "SleevePatchRightSize") Then Form1.tbResizeRightPatch.Value = reader.ReadElementContentAsString()
+                            If (reader.Name = "SleevePatchLeftAngle") Then Form1.nudLeftPatchAngle.Value = reader.ReadElementContentAsString()
+                            If (reader.Name = "SleevePatchRightAngle") Then Form1.nudRightPatchAngle.Value = reader.ReadElementContentAsString()
+
+                            For i = 0 To aPaintTemplateOrder.Count - 1
+                                If (reader.Name = "aPaint" & i) Then aPaintTemplateOrder(i) = reader.ReadElementContentAsString()
+                            Next
+                    End Select
+                End While
+            End Using
+
+            ' Slider2_ValueChanged gives the swash the size of text 1. The slider is set here to
+            ' the box of text 1, as btnOpenTemplate_Click would set it, and then the swash gets its
+            ' own rectangle and box back.
+            Select Case selTextPath
+                Case 1 : Form1.Slider2.Value = Math.Max(newWidth4, newHeight4)
+                Case 2 : Form1.Slider2.Value = Math.Max(newWidth5, newHeight5)
+            End Select
+            logoLocation7 = swashLocation
+            newWidth7 = swashBox
+            newHeight7 = swashBox
+
+        Catch ex As Exception
+            KryptonMessageBox.Show(ex.Message, "Error", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Reads one of the X, Y, Width and Height elements of a slot's rectangle. The size box is
+    ''' square and scaleImage fitted the image into it, so the larger side gives the box back. A side
+    ''' over 500, beyond the sliders, means the slot was never sized: box 0.
+    ''' </summary>
+    Private Sub getSlot(ByVal reader As XmlTextReader, ByVal name As String, ByRef location As Rectangle, ByRef boxW As Integer, ByRef boxH As Integer)
+        If (reader.Name = name & "_X") Then location.X = reader.ReadElementContentAsString()
+        If (reader.Name = name & "_Y") Then location.Y = reader.ReadElementContentAsString()
+        If (reader.Name = name & "_Width") Then location.Width = reader.ReadElementContentAsString()
+        If (reader.Name = name & "_Height") Then
+            location.Height = reader.ReadElementContentAsString()
+            boxW = Math.Max(location.Width, location.Height)
+            If boxW > 500 Then boxW = 0
+            boxH = boxW
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Turns the Base64 text of an image element back into the image, in the format it was saved
+    ''' in. An empty element gives Nothing.
+    ''' </summary>
+    Private Function getImage(ByVal base64 As String) As Bitmap
+        If base64 = "" Then Return Nothing
+        ' The stream stays open: GDI+ reads from it for as long as the image lives.
+        Return Image.FromStream(New MemoryStream(Convert.FromBase64String(base64)))
+    End Function
+
+    ''' <summary>
     ''' Three cases are checked in this order: the file exists (ask before replacing), the templates
     ''' folder is missing (offer to create it), or neither (save directly). Answering No leaves the
     ''' existing file untouched.
