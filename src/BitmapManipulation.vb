@@ -5,7 +5,7 @@ Module BitmapManipulation
     ''' then TrimBitmap) and fitted inside the slot's size box newWidthN x newHeightN with its
     ''' proportions kept; a box of 0 (never sized) keeps the bitmap's own size. Sets curLogoN,
     ''' bmpWN/bmpHN and logoLocationN at newXN/newYN, which keep the centre the slot had. A slot
-    ''' placed for the first time is centred on the 512 x 512 preview.
+    ''' placed for the first time is centred on JerseyCenterRect.
     ''' </summary>
     Public Sub scaleImage(ByVal original As Bitmap, ByVal n As Integer, Optional ByVal angle As Integer = 0)
         ' No image yet (the wordmark slot at start, a swash with no letter): a transparent pixel,
@@ -38,7 +38,7 @@ Module BitmapManipulation
             g.DrawImage(img, 0, 0, w, h)
         End Using
 
-        If location.IsEmpty Then location = New Rectangle(256, 256, 0, 0)
+        If location.IsEmpty Then location = New Rectangle(JerseyCenterRect.X + JerseyCenterRect.Width \ 2, JerseyCenterRect.Y + JerseyCenterRect.Height \ 2, 0, 0)
         x = location.X + (location.Width - w) \ 2
         y = location.Y + (location.Height - h) \ 2
         location = New Rectangle(x, y, w, h)

@@ -28,7 +28,7 @@ Partial Public Class Form1
         ' leaves jc_mark as it was. Image.FromFile keeps the file locked while the image is in
         ' use.
         If My.Computer.FileSystem.FileExists("jc_mark.png") Then jc_mark = Image.FromFile("jc_mark.png")
-        setDefaultFonts()
+        setStartValues()
         ' Runs after getOptions, so the logo is rebuilt at scale 1 with the WordmarkAngle in
         ' effect at that point.
         scaleImage(originalLogo1, 1, WordmarkAngle)
@@ -39,12 +39,22 @@ Partial Public Class Form1
         DoNotLoad = False
         pbJersey.Invalidate()
     End Sub
-    'Default fonts
-    Private Sub setDefaultFonts() 'The fonts the form shows, and the swash font.
+    'Start values
+    Private Sub setStartValues() 'The design takes what the form shows; the fonts and the swash font.
         selFontSize = 72
         selFont = New Font(txtSelectedFont.Text, selFontSize)
         selFont2 = New Font(txtSelectedFont2.Text, selFontSize)
         SwashFont = CustomFont.GetInstance(selFontSize, FontStyle.Regular)
+        strText = txtText.Text : strText2 = txtText2.Text
+        ' Path codes 1 straight, 2 angled and 3 curved follow the order of the combo's items.
+        selTextPath = cboTextPath.Items.IndexOf(cboTextPath.Text) + 1
+        selTextPath2 = cboTextPath2.Items.IndexOf(cboTextPath2.Text) + 1
+        selTextAngle = nudAngle.Value : selTextAngle2 = nudAngle2.Value
+        LetterSpacePercentage = nudLetterSpacing.Value : LetterSpacePercentage2 = nudLetterSpacing2.Value
+        UseShortSleeves = chkUseShortSleeves.Checked : UseProfilePic = chkUseProfilePic.Checked
+        imgOpacityLight = tbShadingLight.Value / 100 : imgOpacityDark = tbShadingDark.Value / 100
+        TextureOpacityLight = tbTexturesLight.Value / 100 : TextureOpacityDark = tbTexturesDark.Value / 100
+        ShadowOpacity = tbShadows.Value / 100 : ButtonsOpacity = tbButtons.Value / 100
     End Sub
     Private Sub Form1_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' FormIsLoaded becomes True only once the form is on screen, after Load has finished.

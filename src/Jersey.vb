@@ -1,5 +1,5 @@
 Partial Module Jersey
-    Public JerseyCenterRect As Rectangle
+    Public JerseyCenterRect As New Rectangle(226, 282, 254, 230) 'the front, centred on its buttons
     Public aPaintOrder(17) As String
     Public aPaintFactoryOrder(17) As String
     Public aPaintDefaultOrder(17) As String

@@ -1005,6 +1005,7 @@ Module modFileIO
     Public Sub getTemplate()
         Dim i As Integer
         Dim swashLocation As Rectangle, swashBox As Integer
+        Dim leftPatchState, rightPatchState As String
 
         Try
             Using reader As New XmlTextReader(TemplatePath & TemplateName & ".xml")
@@ -1056,10 +1057,18 @@ Module modFileIO
                                 End If
                             Next
 
-                            If (reader.Name = "UseLeftPatch") Then Form1.chkUseLeftPatch.CheckState = reader.ReadElementContentAsString()
-                            If (reader.Name = "UseRightPatch") Then Form1.chkUseRightPatch.CheckState = reader.ReadElementContentAsString()
-                            If (reader.Name = "SleevePatchLeft") Then originalLogo2 = getImage(reader.ReadElementContentAsString())
-                            If (reader.Name = "SleevePatchRight") Then originalLogo3 = getImage(reader.ReadElementContentAsString())
+                            ' A patch box is set once its image is read, so that its handler
+                            ' enables the patch's controls as after an import.
+                            If (reader.Name = "UseLeftPatch") Then leftPatchState = reader.ReadElementContentAsString()
+                            If (reader.Name = "UseRightPatch") Then rightPatchState = reader.ReadElementContentAsString()
+                            If (reader.Name = "SleevePatchLeft") Then
+                                originalLogo2 = getImage(reader.ReadElementContentAsString())
+                                Form1.chkUseLeftPatch.CheckState = leftPatchState
+                            End If
+                            If (reader.Name = "SleevePatchRight") Then
+                                originalLogo3 = getImage(reader.ReadElementContentAsString())
+                                Form1.chkUseRightPatch.CheckState = rightPatchState
+                            End If
 
                             ' ConvertFromString reads the text with the current culture, as
                             ' ConvertToString wrote it.

@@ -29,6 +29,7 @@ Public Class WordmarkTextTests
         f.chkFromImage.Checked = False
         f.chkFromFont.Checked = True
         f.txtText.Text = "I"
+        f.txtText2.Text = ""
         f.nudOutlineSize1.Value = 3
         f.nudOutlineSize2.Value = 3
         f.nudAngle.Value = 340
