@@ -186,7 +186,7 @@ Partial Class Form1
                 ' and both No values are 7, so these comparisons match.
                 If msg = MsgBoxResult.Yes Then
                     Microsoft.VisualBasic.FileIO.FileSystem.DeleteFile(JerseyFolder & txtNewTeamName.Text)
-                    jerseyBitmap.Save(JerseyFolder & txtNewTeamName.Text, System.Drawing.Imaging.ImageFormat.Png)
+                    jerseyBitmap.Save((JerseyFolder & txtNewTeamName.Text).Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Png)
                     ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show("Jersey Saved" _
                 & vbNewLine & vbNewLine & JerseyFolder & txtNewTeamName.Text, "Information", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 ElseIf msg = MsgBoxResult.No Then
@@ -235,7 +235,7 @@ Partial Class Form1
                 KryptonTaskDialog.Dispose()
 
             Else
-                jerseyBitmap.Save(JerseyFolder & txtNewTeamName.Text, System.Drawing.Imaging.ImageFormat.Png)
+                jerseyBitmap.Save((JerseyFolder & txtNewTeamName.Text).Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Png)
                 ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show("Jersey Saved" _
                 & vbNewLine & vbNewLine & JerseyFolder & txtNewTeamName.Text, "Information", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
@@ -266,7 +266,7 @@ Partial Class Form1
             Using (jerseyBitmap)
                 pbJersey.DrawToBitmap(jerseyBitmap, pbJersey.ClientRectangle)
                 IO.Directory.CreateDirectory(JerseyFolder)
-                jerseyBitmap.Save(JerseyFolder & txtNewTeamName.Text, System.Drawing.Imaging.ImageFormat.Png)
+                jerseyBitmap.Save((JerseyFolder & txtNewTeamName.Text).Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Png)
             End Using
             ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show("Jersey Saved" _
                     & vbNewLine & vbNewLine & JerseyFolder & txtNewTeamName.Text, "Information", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -626,7 +626,11 @@ Public Class listboxEx
         ' Every pixel of exactly RGB 250,250,250 becomes transparent, including any in the
         ' hand image or the text.
         cursorBitmap.MakeTransparent(Color.FromArgb(250, 250, 250))
-        effectCursor = CreateCursor(cursorBitmap)
+        Try
+            effectCursor = CreateCursor(cursorBitmap)
+        Catch ex As TypeLoadException
+            ' Without the Windows cursor functions (Mono), the drag shows the plain hand cursor.
+        End Try
         itemOver = -1
         Cursor = effectCursor
     End Sub
@@ -674,6 +678,9 @@ Public Class listboxEx
             End If
             'Drop the item in a new location
             If _itemDnD.item IsNot Items(itemOver) Then
+                ' Cleared first: Mono keeps the moved item selected, and setting SelectedIndex
+                ' below would then raise no SelectedIndexChanged.
+                ClearSelected()
                 Items.Remove(_itemDnD.item)
                 Items.Insert(itemOver, _itemDnD.item)
             End If
