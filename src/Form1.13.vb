@@ -354,8 +354,8 @@ Partial Class Form1
     ''' <summary>
     ''' Puts the form back as the start leaves it. The controls get the designer's values first,
     ''' through their handlers, which also set the enabled states; then the design gets the values
-    ''' its modules start with, so that, as at the start, the parts the combos show are not yet
-    ''' applied; then Form1_Load does the rest of the start.
+    ''' its modules start with; then Form1_Load does the rest of the start, where the design takes
+    ''' what the controls show.
     ''' </summary>
     Public Sub ResetAllControls()
         DoNotLoad = True
@@ -430,15 +430,11 @@ Partial Class Form1
         KryptonColorButton1.Text = "Front/Back Color"
         KryptonColorButton1.SelectedColor = c1
         dbSelectColorItem.Text = "Front/Back"
-        selPinstripes = 0 : selPiping = 0 : selV_Neck = 0 : selSleeveStripes = 0 : selMisc = 0 : selShoulders = 0
-        selSidePanels = 0 : selShading = 0 : selShadows = 0 : selTexture = 0 : selButtons = 0 : UseShortSleeves = False
-        imgOpacityLight = 0 : imgOpacityDark = 0 : TextureOpacityLight = 0 : TextureOpacityDark = 0 : ShadowOpacity = 0 : ButtonsOpacity = 0
         selFontStyle = FontStyle.Regular : selFontStyle2 = FontStyle.Regular
         FontOutlineSize1 = 0 : FontOutlineSize2 = 0 : FontOutlineSize1_2 = 0 : FontOutlineSize2_2 = 0
-        WordmarkAngle = 0 : selTextAngle = 0 : selTextAngle2 = 0 : LetterSpacePercentage = 0 : LetterSpacePercentage2 = 0
-        strText = "" : strText2 = "" : strSwash = "" : selTextPath = 0 : selTextPath2 = 0
+        WordmarkAngle = 0 : strSwash = ""
         noText = False : noText2 = False : noSwash = False : UseSwash = False : LockSwash = False
-        UseProfilePic = False : ProfilePic = Nothing
+        ProfilePic = Nothing
         UseExtraLayer = False : LayerCount = 0 : ImportedLayer = Nothing
         SleevePatchLeftAngle = 0 : SleevePatchRightAngle = 0
         oBitmap = Nothing
@@ -460,7 +456,7 @@ Partial Class Form1
         UseTemplateOrder = False
 
         ' The rest as the start sets it: a new undo manager (the changes above are not undoable),
-        ' the layer order, the options, the fonts, the wordmark slot, and the repaint.
+        ' the layer order, the options, the start values, the wordmark slot, and the repaint.
         Form1_Load(Me, New System.EventArgs())
         btnUndo.Enabled = False
         btnRedo.Enabled = False

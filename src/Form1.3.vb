@@ -51,6 +51,15 @@ Partial Public Class Form1
         selTextPath2 = cboTextPath2.Items.IndexOf(cboTextPath2.Text) + 1
         selTextAngle = nudAngle.Value : selTextAngle2 = nudAngle2.Value
         LetterSpacePercentage = nudLetterSpacing.Value : LetterSpacePercentage2 = nudLetterSpacing2.Value
+        ' Part codes follow the order of each combo's items.
+        selPinstripes = cboPinstripes.Items.IndexOf(cboPinstripes.Text) : selPiping = cboPiping.Items.IndexOf(cboPiping.Text)
+        selV_Neck = cboV_Neck.Items.IndexOf(cboV_Neck.Text) : selSleeveStripes = cboSleeveStripes.Items.IndexOf(cboSleeveStripes.Text)
+        selShoulders = cboShoulders.Items.IndexOf(cboShoulders.Text) : selSidePanels = cboSidePanels.Items.IndexOf(cboSidePanels.Text)
+        selMisc = cboMiscellaneous.Items.IndexOf(cboMiscellaneous.Text) : selButtons = cboButtons.Items.IndexOf(cboButtons.Text)
+        selShading = cboShading.Items.IndexOf(cboShading.Text) : selShadows = cboShadows.Items.IndexOf(cboShadows.Text)
+        selTexture = cboTextures.Items.IndexOf(cboTextures.Text)
+        selShadingLight = chkShadingLight.Checked : selShadingDark = chkShadingDark.Checked
+        UseTexturesLight = chkTexturesLight.Checked : UseTexturesDark = chkTexturesDark.Checked
         UseShortSleeves = chkUseShortSleeves.Checked : UseProfilePic = chkUseProfilePic.Checked
         imgOpacityLight = tbShadingLight.Value / 100 : imgOpacityDark = tbShadingDark.Value / 100
         TextureOpacityLight = tbTexturesLight.Value / 100 : TextureOpacityDark = tbTexturesDark.Value / 100

@@ -30,12 +30,10 @@ Public Class PartsTests
             Assert.Equal(r.Item2 & " " & c.ToArgb(), r.Item2 & " " & TestForm.Preview(f).GetPixel(r.Item4.X, r.Item4.Y).ToArgb())
             r.Item1.Text = "None"
         Next
-        ' The box shows ticked at the start; ticking it again puts the short sleeves in slot 2.
-        f.chkUseShortSleeves.Checked = False
-        f.chkUseShortSleeves.Checked = True
+        ' Short sleeves, ticked at the start, in slot 2.
+        f.KryptonContextMenuRadioButton2_Click(Nothing, Nothing)
         f.KryptonColorButton1.SelectedColor = Color.Teal
         Assert.Equal(Color.Teal.ToArgb(), TestForm.Preview(f).GetPixel(20, 100).ToArgb())
-        f.chkUseShortSleeves.Checked = False
     End Sub
 
     <Fact>
@@ -49,7 +47,6 @@ Public Class PartsTests
             Assert.Equal("c" & n & " " & Color.FromArgb(n, 100, 200).ToArgb(), "c" & n & " " & slot.GetValue(Nothing).ToArgb())
             eyeDropper.Invoke(f, {f.GEyeDropper1, Color.FromArgb(n, 200, 100)})
             Assert.Equal("c" & n & " " & Color.FromArgb(n, 200, 100).ToArgb(), "c" & n & " " & slot.GetValue(Nothing).ToArgb())
-            slot.SetValue(Nothing, Color.Empty)
         Next
     End Sub
 
@@ -61,49 +58,24 @@ Public Class PartsTests
         Png(dir & "pic.png", 100, 100, Color.Orange, New Rectangle(0, 0, 100, 100))
         Png(dir & "red.png", 512, 512, Color.Red, New Rectangle(50, 400, 100, 100))
         Png(dir & "lime.png", 512, 512, Color.Lime, New Rectangle(250, 400, 100, 100))
-        ' The profile picture's panel opened; its box shows ticked at the start, and ticking it again
-        ' switches the frame on.
+        ' The profile picture's panel opened; its box is ticked at the start.
         f.Header17.Collapsed = False
-        f.chkUseProfilePic.Checked = False
-        f.chkUseProfilePic.Checked = True
-        Choosing(dir & "pic.png", Sub() f.btnImportProfilePic.PerformClick())
+        TestForm.Answering(Sub() f.btnImportProfilePic.PerformClick(), TestForm.Choose(dir & "pic.png"))
         ' The picture fills the frame's box at (333, 10), 170 x 154.
         Assert.Equal(Color.Orange.ToArgb(), TestForm.Preview(f).GetPixel(418, 87).ToArgb())
 
         f.chkUseExtraLayer.Checked = True
-        Choosing("""" & dir & "red.png"" """ & dir & "lime.png""", Sub() f.btnImportLayer.PerformClick())
+        TestForm.Answering(Sub() f.btnImportLayer.PerformClick(), TestForm.Choose("""" & dir & "red.png"" """ & dir & "lime.png"""))
         Assert.Equal("2", f.txtExtraLayers.Text)
         Dim b = TestForm.Preview(f)
         Assert.Equal(Color.Red.ToArgb(), b.GetPixel(100, 450).ToArgb())
         Assert.Equal(Color.Lime.ToArgb(), b.GetPixel(300, 450).ToArgb())
-        ' Both switched off again, as a start has them.
-        f.chkUseExtraLayer.Checked = False
-        f.chkUseProfilePic.Checked = False
     End Sub
 
     Private Sub Png(file As String, width As Integer, height As Integer, colour As Color, area As Rectangle)
         Using bmp As New Bitmap(width, height), g = Graphics.FromImage(bmp), brush As New SolidBrush(colour)
             g.FillRectangle(brush, area)
             bmp.Save(file, Imaging.ImageFormat.Png)
-        End Using
-    End Sub
-
-    ''' <summary>Runs action while a timer answers the open file dialog it shows with these file names.</summary>
-    Private Sub Choosing(names As String, action As Action)
-        Using t As New Timer With {.Interval = 300}
-            AddHandler t.Tick, Sub()
-                                   For Each d As Form In Application.OpenForms
-                                       If d.Modal AndAlso d.AcceptButton IsNot Nothing Then
-                                           t.Stop()
-                                           ' The file name box is the one combo the dialog leaves empty.
-                                           d.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "").Text = names
-                                           d.AcceptButton.PerformClick()
-                                           Exit For
-                                       End If
-                                   Next
-                               End Sub
-            t.Start()
-            action()
         End Using
     End Sub
 End Class

@@ -6,15 +6,15 @@ Public Class TemplateTests
 
     <Fact>
     Public Sub ATemplateOpensAsTheDesignSavedInIt()
-        Dim f = FreshStart()
+        Dim f = TestForm.Fresh()
         Design(f)
         Dim saved = Pixels(TestForm.Preview(f))
         Dim order = aPaintOrder.ToArray()
-        Answering(Sub() f.btnSaveTemplate.PerformClick())
-        Answering(Sub() f.btnClearAll.PerformClick())
+        TestForm.Answering(Sub() f.btnSaveTemplate.PerformClick())
+        TestForm.Answering(Sub() f.btnClearAll.PerformClick())
         Assert.NotEqual(saved, Pixels(TestForm.Preview(f)))
         TemplateName = "Test_Team"
-        Answering(Sub() f.btnOpenTemplate.PerformClick())
+        TestForm.Answering(Sub() f.btnOpenTemplate.PerformClick())
         Assert.Equal(saved, Pixels(TestForm.Preview(f)))
         Assert.Equal(order, aPaintOrder)
         Assert.Equal("Template ""Test_Team"" Loaded", f.ToolStripStatusLabel1.Text)
@@ -23,11 +23,11 @@ Public Class TemplateTests
 
     <Fact>
     Public Sub ClearAllBringsBackTheStart()
-        Dim f = FreshStart()
+        Dim f = TestForm.Fresh()
         Dim start = Pixels(TestForm.Preview(f))
         Dim startValues = DesignValues()
         Design(f)
-        Answering(Sub() f.btnClearAll.PerformClick())
+        TestForm.Answering(Sub() f.btnClearAll.PerformClick())
         Assert.Equal(start, Pixels(TestForm.Preview(f)))
         Assert.Equal(startValues, DesignValues())
         Assert.False(f.btnUndo.Enabled)
@@ -35,12 +35,12 @@ Public Class TemplateTests
 
     <Fact>
     Public Sub ATemplateWithoutLayerOrderOpensInTheDefaultOrder()
-        Dim f = FreshStart()
+        Dim f = TestForm.Fresh()
         Design(f)
-        Answering(Sub() f.btnSaveTemplate.PerformClick())
+        TestForm.Answering(Sub() f.btnSaveTemplate.PerformClick())
         Dim file = TemplatesFolder & "Test_Team.xml"
         IO.File.WriteAllText(file, Regex.Replace(IO.File.ReadAllText(file), "<aPaint\d+>.*</aPaint\d+>", ""))
-        Answering(Sub() f.btnOpenTemplate.PerformClick())
+        TestForm.Answering(Sub() f.btnOpenTemplate.PerformClick())
         Assert.Equal(aPaintDefaultOrder, aPaintOrder)
         Assert.Equal("Layer Order: Default", f.ToolStripStatusLabel3.Text)
     End Sub
@@ -104,20 +104,6 @@ Public Class TemplateTests
         Return Image.FromStream(ms)
     End Function
 
-    ''' <summary>
-    ''' A fresh start as a new process has it: the fields of modules Jersey and Resize at their first
-    ''' values (the layer order arrays keep their size), no update check, then Form1 loaded anew.
-    ''' </summary>
-    Private Function FreshStart() As Form1
-        For Each m In {GetType(Jersey), GetType(Resize)}
-            For Each fi In m.GetFields()
-                If fi.FieldType IsNot GetType(String()) Then fi.SetValue(Nothing, If(fi.FieldType.IsValueType, Activator.CreateInstance(fi.FieldType), Nothing))
-            Next
-        Next
-        AutoUpdateOn = False
-        Return TestForm.Fresh()
-    End Function
-
     ''' <summary>The fields of modules Jersey and Resize, as text.</summary>
     Private Function DesignValues() As String()
         Dim values As New List(Of String)
@@ -130,19 +116,6 @@ Public Class TemplateTests
         Next
         Return values.ToArray()
     End Function
-
-    ''' <summary>Runs action, pressing the default button of each dialog the program shows meanwhile.</summary>
-    Private Sub Answering(action As Action)
-        Using t As New Timer With {.Interval = 300}
-            AddHandler t.Tick, Sub()
-                                   For Each d As Form In Application.OpenForms
-                                       If d.Modal AndAlso d.AcceptButton IsNot Nothing Then d.AcceptButton.PerformClick() : Exit For
-                                   Next
-                               End Sub
-            t.Start()
-            action()
-        End Using
-    End Sub
 
     Private Function Pixels(b As Bitmap) As Byte()
         Dim d = b.LockBits(New Rectangle(0, 0, b.Width, b.Height), ImageLockMode.ReadOnly, PixelFormat.Format32bppArgb)

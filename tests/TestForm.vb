@@ -47,6 +47,7 @@ Module TestForm
     ''' <summary>
     ''' Runs action while a timer hands each modal dialog the program shows, in turn, to the next
     ''' answer; a dialog left with no answer is accepted or closed, so the test goes on and fails.
+    ''' An answer runs outside the timer's tick, so a dialog it opens is answered too.
     ''' </summary>
     Public Sub Answering(action As Action, ParamArray answers() As Action(Of Form))
         Dim queue As New Queue(Of Action(Of Form))(answers)
@@ -54,7 +55,12 @@ Module TestForm
             AddHandler t.Tick, Sub()
                                    Dim d = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
                                    If d Is Nothing Then Return
-                                   If queue.Count > 0 Then queue.Dequeue()(d) Else If d.AcceptButton IsNot Nothing Then d.AcceptButton.PerformClick() Else d.Close()
+                                   t.Stop()
+                                   Dim answer = If(queue.Count > 0, queue.Dequeue(), Sub(x) If x.AcceptButton IsNot Nothing Then x.AcceptButton.PerformClick() Else x.Close())
+                                   d.BeginInvoke(Sub()
+                                                     t.Start()
+                                                     answer(d)
+                                                 End Sub)
                                End Sub
             t.Start()
             action()
@@ -69,9 +75,10 @@ Module TestForm
                End Sub
     End Function
 
-    ''' <summary>Also reads what the dialog shows, before pressing.</summary>
+    ''' <summary>Also reads what the dialog shows, its title first, before pressing.</summary>
     Public Function Press(text As String, seen As List(Of String)) As Action(Of Form)
         Return Sub(d)
+                   seen.Add(d.Text)
                    seen.AddRange(All(d).Select(Function(x) x.Text))
                    Press(text)(d)
                End Sub

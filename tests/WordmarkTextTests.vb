@@ -97,4 +97,16 @@ Public Class WordmarkTextTests
         f.chkUseLeftPatch.Checked = False
         originalLogo1 = Nothing : originalLogo2 = Nothing : WordmarkAngle = 0
     End Sub
+    <Fact>
+    Public Sub TextTypedAfterTickingTextShowsOnThePathTheFormShows()
+        Dim f = TestForm.Fresh()
+        f.chkFromFont.Checked = True
+        f.txtText2.Text = ""
+        f.txtText.Text = "HI"
+        c5 = Fill
+        Dim bmp = TestForm.Preview(f)
+        Dim r = logoLocation6
+        Assert.Equal("Curved", f.cboTextPath.Text)
+        Assert.Contains(Fill.ToArgb(), From x In Enumerable.Range(r.Left, r.Width) From y In Enumerable.Range(r.Top, r.Height) Select bmp.GetPixel(x, y).ToArgb())
+    End Sub
 End Class
