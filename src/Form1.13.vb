@@ -425,11 +425,8 @@ Partial Class Form1
         c25 = Color.Empty : c26 = Color.Empty
         ' The colour button edits Front/Back, as cboMiscellaneous_SelectedIndexChanged leaves it at the
         ' start.
-        selColor = 1
         KryptonContextMenuRadioButton1.Checked = True
-        KryptonColorButton1.Text = "Front/Back Color"
-        KryptonColorButton1.SelectedColor = c1
-        dbSelectColorItem.Text = "Front/Back"
+        KryptonContextMenuRadioButton1_Click(KryptonContextMenuRadioButton1, New System.EventArgs())
         selFontStyle = FontStyle.Regular : selFontStyle2 = FontStyle.Regular
         FontOutlineSize1 = 0 : FontOutlineSize2 = 0 : FontOutlineSize1_2 = 0 : FontOutlineSize2_2 = 0
         WordmarkAngle = 0 : strSwash = ""
