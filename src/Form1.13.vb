@@ -488,9 +488,14 @@ Partial Class Form1
         If e.Control Then
             Select Case e.KeyCode
                 Case Keys.Z
+                    ' Focus moves to the button as with a click, so the focused control files its change first.
+                    btnUndo.Focus()
                     btnUndo_Click(btnUndo, New System.EventArgs())
+                    e.SuppressKeyPress = True
                 Case Keys.Y
+                    btnRedo.Focus()
                     btnRedo_Click(btnRedo, New System.EventArgs())
+                    e.SuppressKeyPress = True
             End Select
         End If
     End Sub

@@ -45,7 +45,7 @@ Partial Public Class Form1
         selFont = New Font(txtSelectedFont.Text, selFontSize)
         selFont2 = New Font(txtSelectedFont2.Text, selFontSize)
         SwashFont = CustomFont.GetInstance(selFontSize, FontStyle.Regular)
-        strText = txtText.Text : strText2 = txtText2.Text
+        strText = txtText.Text : strText2 = txtText2.Text : strSwash = txtSwashLetter.Text
         ' Path codes 1 straight, 2 angled and 3 curved follow the order of the combo's items.
         selTextPath = cboTextPath.Items.IndexOf(cboTextPath.Text) + 1
         selTextPath2 = cboTextPath2.Items.IndexOf(cboTextPath2.Text) + 1

@@ -1,6 +1,6 @@
 ' Stands in for the Krypton toolkit's KryptonColorButton and ColorEventArgs
 ' (ComponentFactory.Krypton.Toolkit): a button showing its colour in a strip; PerformDropDown lets
-' the user choose a colour with a ColorDialog.
+' the user choose a colour with a ColorDialog, shown after it returns.
 Namespace ComponentFactory.Krypton.Toolkit
 
     Public Class ColorEventArgs
@@ -33,10 +33,13 @@ Namespace ComponentFactory.Krypton.Toolkit
             End Set
         End Property
 
+        ''' <summary>Returns at once, as the toolkit's drop-down does; the chosen colour comes afterwards.</summary>
         Public Sub PerformDropDown()
-            Using dlg As New ColorDialog With {.Color = SelectedColor, .FullOpen = True}
-                If dlg.ShowDialog(FindForm()) = DialogResult.OK Then SelectedColor = dlg.Color
-            End Using
+            BeginInvoke(New MethodInvoker(Sub()
+                                              Using dlg As New ColorDialog With {.Color = SelectedColor, .FullOpen = True}
+                                                  If dlg.ShowDialog(FindForm()) = DialogResult.OK Then SelectedColor = dlg.Color
+                                              End Using
+                                          End Sub))
         End Sub
 
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)

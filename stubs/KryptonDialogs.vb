@@ -62,11 +62,10 @@ Namespace ComponentFactory.Krypton.Toolkit
                 If sysIcon IsNot Nothing Then f.Controls.Add(New PictureBox With {.Image = sysIcon.ToBitmap(), .Bounds = New Rectangle(12, 12, 32, 32)})
                 For Each line As Label In {New Label With {.Text = MainInstruction, .Font = New Font(f.Font.FontFamily, 11, FontStyle.Bold), .ForeColor = Color.Navy},
                                            New Label With {.Text = Content}}
-                    line.Location = New Point(56, y)
-                    line.AutoSize = True
-                    line.MaximumSize = New Size(340, 0)
+                    ' The content wraps within the dialog's width; a long path breaks where it must.
+                    line.Bounds = New Rectangle(56, y, 340, TextRenderer.MeasureText(line.Text, line.Font, New Size(340, 0), TextFormatFlags.WordBreak).Height)
                     f.Controls.Add(line)
-                    y += line.PreferredHeight + 10
+                    y += line.Height + 10
                 Next
                 For Each cmd As KryptonTaskDialogCommand In CommandButtons
                     Dim c As KryptonTaskDialogCommand = cmd

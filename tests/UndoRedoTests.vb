@@ -42,6 +42,24 @@ Public Class UndoRedoTests
         Assert.Equal(Color.FromArgb(12, 34, 56).ToArgb(), TestForm.Preview(f).GetPixel(100, 400).ToArgb())
         Assert.True(f.btnUndo.Enabled)
         Assert.False(f.btnRedo.Enabled)
+
+        ' Ctrl+Z and Ctrl+Y as the buttons: the focused control files its change first, and the key goes no further.
+        Dim press = Sub(key As Keys)
+                        Dim e As New KeyEventArgs(Keys.Control Or key)
+                        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {e})
+                        Assert.True(e.SuppressKeyPress)
+                    End Sub
+        Dim stripes = f.cboPinstripes.Text
+        Edit(f, f.txtTeamName, Sub() f.txtTeamName.Text = "Cubs")
+        f.cboPinstripes.Focus()
+        f.cboPinstripes.Text = "Thick"
+        press(Keys.Z)
+        Assert.Equal({stripes, "Cubs"}, {f.cboPinstripes.Text, f.txtTeamName.Text})
+        press(Keys.Z)
+        Assert.Equal({stripes, "Sox"}, {f.cboPinstripes.Text, f.txtTeamName.Text})
+        press(Keys.Y)
+        press(Keys.Y)
+        Assert.Equal({"Thick", "Cubs"}, {f.cboPinstripes.Text, f.txtTeamName.Text})
     End Sub
 
     <Fact>

@@ -109,4 +109,27 @@ Public Class WordmarkTextTests
         Assert.Equal("Curved", f.cboTextPath.Text)
         Assert.Contains(Fill.ToArgb(), From x In Enumerable.Range(r.Left, r.Width) From y In Enumerable.Range(r.Top, r.Height) Select bmp.GetPixel(x, y).ToArgb())
     End Sub
+
+    <Fact>
+    Public Sub UseSwashShowsTheLetterInTheSwashBoxAtOnceAndAfterClearAll()
+        Dim f = TestForm.Fresh()
+        Dim fillPixels = Function()
+                             Dim bmp = TestForm.Preview(f)
+                             Return (From x In Enumerable.Range(0, 512) From y In Enumerable.Range(0, 512) Where bmp.GetPixel(x, y).ToArgb() = Fill.ToArgb()).Count()
+                         End Function
+        For Each start In {"Fresh", "Clear All"}
+            If start = "Clear All" Then TestForm.Answering(Sub() f.btnClearAll.PerformClick())
+            f.chkFromFont.Checked = True
+            f.cboTextPath.Text = "Straight"
+            c5 = Fill
+            Dim textOnly = fillPixels()
+            f.chkUseSwash.Checked = True
+            Assert.True(fillPixels() > textOnly, start)
+        Next
+        Dim withX = fillPixels()
+        f.txtSwashLetter.Text = "Q"
+        Assert.NotEqual(withX, fillPixels())
+        f.chkUseSwash.Checked = False
+        f.chkFromFont.Checked = False
+    End Sub
 End Class
