@@ -190,6 +190,7 @@ Partial Class Form1
                     ComponentFactory.Krypton.Toolkit.KryptonMessageBox.Show("Jersey Saved" _
                 & vbNewLine & vbNewLine & JerseyFolder & txtNewTeamName.Text, "Information", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 ElseIf msg = MsgBoxResult.No Then
+                    jerseyBitmap.Dispose()
                     Exit Sub
                 End If
             ElseIf Not IO.Directory.Exists(JerseyFolder) Then
@@ -291,7 +292,9 @@ Partial Class Form1
         Try
 
             If OpenFileDialog1.ShowDialog() <> DialogResult.Cancel Then
+                Dim oldPic = Jersey.ProfilePic
                 Jersey.ProfilePic = Image.FromFile(OpenFileDialog1.FileName)
+                If oldPic IsNot Nothing Then oldPic.Dispose()
                 If Not DoNotLoad Then
                     pbJersey.Invalidate()
                 End If
@@ -313,7 +316,8 @@ Partial Class Form1
             If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
 
                 ' A new selection replaces any previously imported layers instead of adding to
-                ' them.
+                ' them, and releases them.
+                If Jersey.ImportedLayer IsNot Nothing Then Array.ForEach(Jersey.ImportedLayer, Sub(layer) If layer IsNot Nothing Then layer.Dispose())
                 Jersey.ImportedLayer = Nothing
                 i = 0
 
@@ -610,6 +614,7 @@ Public Class listboxEx
         _itemDnD.item = Items(IndexFromPoint(New Point(e.X, e.Y)))
         _itemDnD.index = IndexFromPoint(New Point(e.X, e.Y))
         'Create a huge Cursor image (-> Memory)
+        If effectCursor IsNot Nothing AndAlso effectCursor IsNot Cursors.Hand Then effectCursor.Dispose()
         effectCursor = Cursors.Hand
         Dim rect As Rectangle = GetItemRectangle(_itemDnD.index)
         ' The extra 17 by 22 pixels leave room for the hand cursor drawn at the top-left. The
@@ -620,7 +625,8 @@ Public Class listboxEx
         g.Clear(Color.FromArgb(250, 250, 250))
         'Create the Icon from painted image
         effectCursor.Draw(g, Rectangle.Round(cursorBitmap.GetBounds(GraphicsUnit.Pixel)))
-        g.DrawString(_itemDnD.item.ToString(), Font, New SolidBrush(SystemColors.Highlight), 17, 22)
+        g.DrawString(_itemDnD.item.ToString(), Font, SystemBrushes.Highlight, 17, 22)
+        g.Dispose()
         ' Every pixel of exactly RGB 250,250,250 becomes transparent, including any in the
         ' hand image or the text.
         cursorBitmap.MakeTransparent(Color.FromArgb(250, 250, 250))
@@ -629,6 +635,7 @@ Public Class listboxEx
         Catch ex As TypeLoadException
             ' Without the Windows cursor functions (Mono), the drag shows the plain hand cursor.
         End Try
+        cursorBitmap.Dispose()
         itemOver = -1
         Cursor = effectCursor
     End Sub
@@ -721,7 +728,7 @@ Public Class listboxEx
         ptr = Marshal.AllocHGlobal(Marshal.SizeOf(tmp))
         Marshal.StructureToPtr(tmp, ptr, True)
         Dim cursorHandle As IntPtr = CreateIconIndirect(ptr)
-        DestroyIcon(ptr)
+        Marshal.FreeHGlobal(ptr)
         ' CreateIconIndirect makes its own copies of both bitmaps, so the two GDI handles from
         ' GetHbitmap can be deleted as soon as the cursor exists.
         DeleteObject(tmp.hbmMask)

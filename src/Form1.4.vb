@@ -16,11 +16,11 @@ Partial Public Class Form1
         OpenFileDialog1.FileName = ""
         ' Any result other than Cancel goes on to read the chosen file.
         If OpenFileDialog1.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
-            Using str = File.OpenRead(OpenFileDialog1.FileName)
-                ' DirectCast throws InvalidCastException if the stream decodes to a metafile
-                ' rather than a raster image.
-                originalLogo1 = DirectCast(Image.FromStream(str), Bitmap) 'Load image
-            End Using
+            ' The stream stays open: GDI+ reads from it for as long as the image lives.
+            Dim str As New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName))
+            ' DirectCast throws InvalidCastException if the stream decodes to a metafile
+            ' rather than a raster image.
+            originalLogo1 = DirectCast(Image.FromStream(str), Bitmap) 'Load image
             pbLogo.Image = originalLogo1
             ' The field is reset before the control. If the control already holds 0, no
             ' ValueChanged fires, so the explicit scale below still redraws at 0 degrees.

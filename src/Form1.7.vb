@@ -165,8 +165,11 @@ Partial Public Class Form1
             If OpenFileDialog1.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 ' The load comes before any other change. If it throws (missing file or not an
                 ' image), the catch shows the message and the previous patch and control states
-                ' are kept. Image.FromFile keeps the file locked while the image is held.
+                ' are kept. Image.FromFile keeps the file locked while the image is held, so the
+                ' previous image is released once the new one is in.
+                Dim oldLogo2 = originalLogo2
                 originalLogo2 = Bitmap.FromFile(OpenFileDialog1.FileName)
+                If oldLogo2 IsNot Nothing Then oldLogo2.Dispose()
                 nudLeftPatchAngle.Enabled = True
                 tbResizeLeftPatch.Enabled = True
                 btnNudgeLeftPatchUp.Enabled = True
@@ -293,7 +296,9 @@ Partial Public Class Form1
             If OpenFileDialog1.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 ' The load comes first, so a failed load leaves the previous right patch and
                 ' control states in place.
+                Dim oldLogo3 = originalLogo3
                 originalLogo3 = Bitmap.FromFile(OpenFileDialog1.FileName)
+                If oldLogo3 IsNot Nothing Then oldLogo3.Dispose()
                 nudRightPatchAngle.Enabled = True
                 tbResizeRightPatch.Enabled = True
                 btnNudgeRightPatchUp.Enabled = True

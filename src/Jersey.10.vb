@@ -25,6 +25,8 @@ Partial Module Jersey
         oTextPath.OutlineSize1 = FontOutlineSize1_2
         oTextPath.OutlineSize2 = FontOutlineSize2_2
         oBitmap = oTextPath.TextOnPathBitmap
+        oTextPath.FontTOP.Dispose()
+        oBitmap = Resize.TrimBitmap(oBitmap)
         oGpPath.Dispose()
     End Sub
     Sub getCurvedText2()
@@ -56,6 +58,7 @@ Partial Module Jersey
         oTextPath2.OutlineSize1 = FontOutlineSize1_2
         oTextPath2.OutlineSize2 = FontOutlineSize2_2
         oBitmap = oTextPath2.TextOnPathBitmap
+        oTextPath2.FontTOP.Dispose()
         oBitmap = Resize.TrimBitmap(oBitmap)
         oGpPath2.Dispose()
     End Sub

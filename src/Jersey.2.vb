@@ -124,6 +124,7 @@ Partial Module Jersey
                 ' joins back to 222,228 and follows the curve round to 274,239.
                 pfad1.AddBeziers(New Point() {New Point(222, 228), New Point(222, 234), New Point(222, 240), New Point(223, 246), New Point(242, 247), New Point(259, 246), New Point(274, 239)})
                 e.Graphics.FillPath(brush1, pfad1)
+                pen123.Dispose()
                 ' The two longer strokes below are drawn 4 px wide.
                 pen123 = New Pen(brush1, 4)
                 pfad1.Reset()

@@ -31,6 +31,8 @@ Partial Module Jersey
                     img = SetImgOpacity(img, TextureOpacityLight)
                     e.Graphics.DrawImage(img, 0, 0, 512, 512)
                     img.Dispose()
+                Else
+                    img.Dispose()
                 End If
                 If UseTexturesDark = True Then
                     Dim imgd As Image = My.Resources.TextureMeshDark

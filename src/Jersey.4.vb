@@ -485,6 +485,7 @@ Partial Module Jersey
 
 
                 pSPn7.Dispose()
+                pSPn12.Dispose()
                 pSBr7.Dispose()
                 pSBr12.Dispose()
         End Select

@@ -92,6 +92,7 @@ Partial Module Jersey
                 e.Graphics.DrawLine(pnB, 342, 352, 342, 475)
                 e.Graphics.DrawLine(pnB, 344, 259, 354, 262)
                 'shaftTop Right
+                pnB.Dispose()
                 pnB = New Pen(brshA, 2)
                 pathBrushA.Reset()
                 pathBrushA.AddBezier(New Point(371, 203), New Point(412, 198), New Point(431, 227), New Point(433, 265))
@@ -188,6 +189,7 @@ Partial Module Jersey
                 e.Graphics.DrawPath(pnB, pathBrushA)
                 e.Graphics.DrawLine(pnB, 362, 370, 362, 475)
                 'SHAFT
+                pnB.Dispose()
                 pnB = New Pen(brshA, 2)
 
                 pathBrushA.Reset()
@@ -309,6 +311,7 @@ Partial Module Jersey
                 pathBrushA.AddBezier(New Point(397, 293), New Point(380, 345), New Point(339, 334), New Point(340, 375))
                 e.Graphics.DrawPath(pnB, pathBrushA)
                 'Shaft
+                pnB.Dispose()
                 pnB = New Pen(brshA, 2)
 
                 pathBrushA.Reset()

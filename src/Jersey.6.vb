@@ -53,6 +53,7 @@ Partial Module Jersey
                 g.Reset()
                 g.AddBeziers(New Point() {New Point(305, 296), New Point(309, 314), New Point(326, 333), New Point(352, 348), New Point(379, 327), New Point(393, 318), New Point(398, 295)})
                 e.Graphics.DrawPath(pen, g)
+                pen.Dispose()
                 ' Stroking the thin c13 line after the wider c14 one leaves 1 pixel of c14 showing
                 ' on each side as piping. Drawing them in the other order would hide the thin line
                 ' completely.
@@ -115,6 +116,7 @@ Partial Module Jersey
                 g.Reset()
                 g.AddBezier(New Point(351, 344), New Point(363, 340), New Point(394, 315), New Point(396, 293))
                 e.Graphics.DrawPath(pen, g)
+                pen.Dispose()
                 ' The thin c13 pass must come after the wide c14 pass, as in case 3. Otherwise the
                 ' piping edge disappears under the wider stroke.
                 pen = New Pen(b, 2)

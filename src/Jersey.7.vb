@@ -98,6 +98,7 @@ Partial Module Jersey
                 e.Graphics.DrawLine(shoulderPen, New Point(391, 289), New Point(448, 316))
                 e.Graphics.DrawLine(shoulderPen, New Point(42, 304), New Point(98, 288))
                 e.Graphics.DrawLine(shoulderPen, New Point(171, 291), New Point(224, 312))
+                shoulderPen.Dispose()
                 ' A 5-pixel primary line drawn over the 14-pixel band leaves (14 - 5) / 2 = 4.5
                 ' pixels of shade showing on each side.
                 shoulderPen = New Pen(shoulderBrush, 5)
@@ -317,6 +318,7 @@ Partial Module Jersey
                 e.Graphics.FillPath(shoulderBrush, path)
                 path.Dispose()
                 shoulderBrush.Dispose()
+                shoulderSHD.Dispose()
             Case 7
                 Dim path As New Drawing2D.GraphicsPath
                 ' In this case the names are swapped. shoulderSHD holds the c15 colour and

@@ -99,6 +99,7 @@ Partial Module Jersey
 
                 e.Graphics.DrawPath(Goldtop, graphTopPath)
 
+                Goldtop.Dispose()
                 ' The thin pass uses exactly the points of the wide pass, so the c10 line
                 ' stays centred on its c11 edging. Changing the points of only one pass would
                 ' shift the line off its edging.
@@ -183,6 +184,7 @@ Partial Module Jersey
 
                 e.Graphics.DrawPath(Goldtop, graphTopPath)
 
+                Goldtop.Dispose()
                 Goldtop = New Pen(bcolorTop, 2)
                 'left
                 graphTopPath.Reset()
@@ -265,6 +267,7 @@ Partial Module Jersey
 
                 e.Graphics.DrawPath(Goldtop, graphTopPath)
 
+                Goldtop.Dispose()
                 Goldtop = New Pen(bcolorTop, 2)
                 'left
                 graphTopPath.Reset()
@@ -346,6 +349,7 @@ Partial Module Jersey
 
                 e.Graphics.DrawPath(Goldtop, graphTopPath)
 
+                Goldtop.Dispose()
                 Goldtop = New Pen(bcolorTop, 2)
                 'left
                 graphTopPath.Reset()
@@ -464,6 +468,7 @@ Partial Module Jersey
 
                 e.Graphics.DrawPath(Goldtop, graphTopPath)
 
+                Goldtop.Dispose()
                 Goldtop = New Pen(bcolorTop, 2)
                 'left
                 graphTopPath.Reset()
@@ -594,6 +599,7 @@ Partial Module Jersey
 
                 e.Graphics.DrawPath(Goldtop, graphTopPath)
 
+                Goldtop.Dispose()
                 Goldtop = New Pen(bcolorTop, 2)
                 'left
                 graphTopPath.Reset()
@@ -692,6 +698,7 @@ Partial Module Jersey
 
                 e.Graphics.DrawPath(Goldtop, graphTopPath)
 
+                Goldtop.Dispose()
                 Goldtop = New Pen(bcolorTop, 6)
                 'left
                 graphTopPath.Reset()
@@ -732,6 +739,7 @@ Partial Module Jersey
 
                 e.Graphics.DrawPath(Goldtop, graphTopPath)
 
+                Goldtop.Dispose()
                 ' The pen is switched to the c11 brush for the second band. The width stays at
                 ' 4, so all three bands match in thickness.
                 Goldtop = New Pen(darkTop, 4)
@@ -746,6 +754,7 @@ Partial Module Jersey
 
                 e.Graphics.DrawPath(Goldtop, graphTopPath)
 
+                Goldtop.Dispose()
                 Goldtop = New Pen(hightop, 4)
                 'left
                 graphTopPath.Reset()

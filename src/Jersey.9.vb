@@ -388,6 +388,7 @@ Partial Module Jersey
         textonpath.OutlineSize1 = FontOutlineSize1
         textonpath.OutlineSize2 = FontOutlineSize2
         oBitmap = textonpath.TextOnPathBitmap()
+        textonpath.FontTOP.Dispose()
         oBitmap = TrimBitmap(oBitmap)
         TextPath.Dispose()
     End Sub
@@ -410,6 +411,8 @@ Partial Module Jersey
         textonpath.OutlineSize1 = FontOutlineSize1
         textonpath.OutlineSize2 = FontOutlineSize2
         oBitmap = textonpath.TextOnPathBitmap()
+        textonpath.FontTOP.Dispose()
+        oBitmap = TrimBitmap(oBitmap)
         TextPath.Dispose()
     End Sub
 
@@ -447,6 +450,7 @@ Partial Module Jersey
         textonpath.OutlineSize1 = FontOutlineSize1
         textonpath.OutlineSize2 = FontOutlineSize2
         oBitmap = textonpath.TextOnPathBitmap()
+        textonpath.FontTOP.Dispose()
         oBitmap = TrimBitmap(oBitmap)
         TextPath.Dispose()
     End Sub
@@ -472,6 +476,7 @@ Partial Module Jersey
         textonpath.OutlineSize1 = FontOutlineSize1
         textonpath.OutlineSize2 = FontOutlineSize2
         oBitmap = textonpath.TextOnPathBitmap()
+        textonpath.FontTOP.Dispose()
         oBitmap = TrimBitmap(oBitmap)
         TextPath.Dispose()
     End Sub
@@ -497,6 +502,7 @@ Partial Module Jersey
         textonpath.OutlineSize1 = FontOutlineSize1_2
         textonpath.OutlineSize2 = FontOutlineSize2_2
         oBitmap = textonpath.TextOnPathBitmap()
+        textonpath.FontTOP.Dispose()
         oBitmap = TrimBitmap(oBitmap)
         TextPath.Dispose()
     End Sub

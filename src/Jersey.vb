@@ -59,7 +59,7 @@ Partial Module Jersey
     Public noText, noText2, noSwash As Boolean
 
     Public Sub DrawJerseyCenterRect(e As PaintEventArgs)
-        e.Graphics.DrawRectangle(New Pen(Color.Red), Jersey.JerseyCenterRect)
+        e.Graphics.DrawRectangle(Pens.Red, Jersey.JerseyCenterRect)
     End Sub
 
     Public Sub DrawBaseFrontBack(e As PaintEventArgs)

@@ -199,6 +199,8 @@ Public Class Options
             End If
         Else
             UseTemplateOrder = False
+            ' An order the list itself edited stays as it is.
+            If PaintOrderUsed = "Edited" Then Exit Sub
             ListboxEx1.Items.Clear()
             ListboxEx1.Items.AddRange(aPaintDefaultOrder)
             ListboxEx1.Items.CopyTo(aPaintOrder, 0)
@@ -215,8 +217,7 @@ Public Class Options
         ResizePicturebox()
         PaintOrderUsed = "Edited"
         lblLayerInfo.Text = "Edited Order"
-        ' If the box was checked, this raises CheckedChanged, which reloads the default order into
-        ' the list and aPaintOrder and sets PaintOrderUsed to "Default".
+        ' If the box was checked, this raises CheckedChanged, which keeps the edited order.
         chkUseTemplateOrder.Checked = False
     End Sub
 
@@ -226,6 +227,7 @@ Public Class Options
         ' The main jersey is captured at 512x512 and scaled by 0.375 below, which gives 192x192,
         ' the size of pbLayers. Changing either number means resizing pbLayers to match.
         Form1.pbJersey.DrawToBitmap(bmp, New Rectangle(0, 0, 512, 512))
+        If pbLayers.Image IsNot Nothing Then pbLayers.Image.Dispose()
         pbLayers.Image = ResizeImage(bmp, 0.375, 0.375, Drawing2D.InterpolationMode.HighQualityBicubic)
 
         bmp.Dispose()
@@ -241,6 +243,7 @@ Public Class Options
 
         rGraph.InterpolationMode = iMode
         rGraph.DrawImage(iImage, 0, 0, rBmp.Width, rBmp.Height)
+        rGraph.Dispose()
 
         Return rBmp
     End Function

@@ -113,10 +113,10 @@ Module Resize
         'make a graphics object from the empty bitmap
         Dim g As Graphics
 
-        ' The canvas size comes from the bounding boxes at 0 and 70 degrees, not from angle. For a
-        ' 100x40 logo these are 100x40 and about 72x108, so the canvas is 108x108.
+        ' The canvas size comes from the bounding boxes at 0 degrees and at angle. For a 100x40
+        ' logo at 70 degrees these are 100x40 and about 72x108, so the canvas is 108x108.
         Dim r1 As Rectangle = BoundingBox(b.Size, 0)
-        Dim r2 As Rectangle = BoundingBox(b.Size, 70)
+        Dim r2 As Rectangle = BoundingBox(b.Size, angle)
 
         Dim t_w As Single = Math.Max(r1.Width, r2.Width)
         Dim t_h As Single = Math.Max(r1.Height, r2.Height)
@@ -195,6 +195,7 @@ Module Resize
 
         GR.PageUnit = GraphicsUnit.Pixel
         GR.DrawImage(OrignalImage, NewR)
+        GR.Dispose()
 
         Return Retbmp
 

@@ -192,8 +192,8 @@ Module modFileIO
 
     ''' <summary>
     ''' Writes the current design as TemplateName.xml in TemplatesFolder. Values are read from
-    ''' Form1's controls and the module-level design state. Errors are shown in a message box and
-    ''' not rethrown.
+    ''' Form1's controls and the module-level design state. Errors go on to the caller, which shows
+    ''' them in a message box.
     ''' </summary>
     Public Sub saveTemplateXML()
         Dim i As Integer
@@ -204,7 +204,7 @@ Module modFileIO
 
             ' The file name comes straight from TemplateName with ".xml" appended.
             ' XmlWriter.Create replaces any existing file of that name.
-            Dim writer As XmlWriter = XmlWriter.Create(TemplatesFolder & TemplateName & ".xml", settings)
+            Using writer As XmlWriter = XmlWriter.Create(TemplatesFolder & TemplateName & ".xml", settings)
             With writer
                 .WriteStartDocument()
                 .WriteComment("XML Database.")
@@ -990,8 +990,10 @@ Module modFileIO
                 .WriteEndDocument()
                 .Close()
             End With
+            End Using
         Catch ex As System.Exception
-            KryptonMessageBox.Show(ex.Message, "Error", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+            ' The caller shows the error in place of its "Template Saved".
+            Throw
         End Try
     End Sub
 

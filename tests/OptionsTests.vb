@@ -29,6 +29,13 @@ Public Class OptionsTests
                                Assert.Equal(aPaintFactoryOrder, aPaintOrder)
                                o.btnResetToDefault.PerformClick()
                                Assert.Equal(edited, aPaintOrder)
+                               ' A template's order, edited, stays as dragged.
+                               aPaintTemplateOrder = aPaintFactoryOrder.Reverse().ToArray()
+                               o.chkUseTemplateOrder.Checked = True
+                               Drag(o.ListboxEx1, 0, 4)
+                               Dim template = aPaintTemplateOrder
+                               Assert.Equal(template.Skip(1).Take(4).Concat(template.Take(1)).Concat(template.Skip(5)), aPaintOrder)
+                               Assert.Equal("Edited", PaintOrderUsed)
                                o.txtJerseyFolder.Text = "/tmp/jc-j/" : o.txtTemplatesFolder.Text = "/tmp/jc-t/" : o.txtProfilePicFolder.Text = "/tmp/jc-p/"
                                o.chkConfirmExit.Checked = False
                                o.btnOK.PerformClick()

@@ -46,6 +46,25 @@ Public Class WordmarkTextTests
     End Sub
 
     <Fact>
+    Public Sub AngledTextAtNoAngleIsCroppedAsStraightTextIs()
+        Dim f = TestForm.Fresh()
+        f.chkFromFont.Checked = True
+        f.txtText.Text = "I"
+        f.txtText2.Text = ""
+        f.nudAngle.Value = 0
+        Dim slots As New List(Of Size)
+        For Each path In {"Straight", "Angled"}
+            f.cboTextPath.Text = path
+            f.Slider2.Value = 0
+            f.Slider2.Value = 300
+            TestForm.Preview(f)
+            slots.Add({logoLocation4, logoLocation5}(slots.Count).Size)
+        Next
+        Assert.Equal(slots(0), slots(1))
+        f.chkFromFont.Checked = False
+    End Sub
+
+    <Fact>
     Public Sub TextTwoHasItsOwnColoursAndLetterSpacingWidensIt()
         Dim f = TestForm.Fresh()
         f.chkFromImage.Checked = False
@@ -88,6 +107,13 @@ Public Class WordmarkTextTests
         Assert.InRange(logoLocation.Width, 49, 51)
         Assert.InRange(logoLocation.X + logoLocation.Width \ 2 - centre.X, -1, 1)
         Assert.InRange(logoLocation.Y + logoLocation.Height \ 2 - centre.Y, -1, 1)
+        ' A square turned an eighth keeps its corners: it fills half its box.
+        originalLogo1 = New Bitmap(100, 100)
+        Graphics.FromImage(originalLogo1).Clear(Fill)
+        f.nudWordmarkAngle.Value = 45
+        Dim bmp = TestForm.Preview(f)
+        Dim filled = Aggregate x In Enumerable.Range(logoLocation.Left, logoLocation.Width) From y In Enumerable.Range(logoLocation.Top, logoLocation.Height) Where bmp.GetPixel(x, y).ToArgb() = Fill.ToArgb() Into Count()
+        Assert.InRange(filled / (logoLocation.Width * logoLocation.Height), 0.4, 0.52)
 
         ' A sleeve patch follows its own size slider.
         originalLogo2 = New Bitmap(40, 80)
