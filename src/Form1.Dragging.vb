@@ -10,8 +10,6 @@ Imports MRG.Controls.UI
 
 Partial Public Class Form1
 
-    Inherits KryptonForm
-
     'patch mover
 
     'large text patch

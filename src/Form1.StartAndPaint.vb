@@ -4,7 +4,6 @@ Imports System.Drawing.Imaging
 Imports AutoUpdaterDotNET
 
 Partial Public Class Form1
-    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
     ''' <summary>
     ''' Runs the whole startup sequence; DoNotLoad is set False and the preview is repainted only

@@ -6,7 +6,6 @@ Imports AutoUpdaterDotNET
 Imports CustomFontDialog
 
 Partial Public Class Form1
-    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
     ''' <summary>
     ''' Hit test for logo 6. It returns True only when (x, y) lies inside logoLocation6 and the

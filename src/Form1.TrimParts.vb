@@ -3,7 +3,6 @@ Imports AutoUpdaterDotNET
 Imports ColorPickerLib
 Imports ComponentFactory.Krypton.Toolkit
 Partial Public Class Form1
-    Inherits KryptonForm
 
     ''' <summary>
     ''' Maps the chosen piping style to its code in Jersey.selPiping and makes the colour slot that

@@ -3,7 +3,6 @@ Imports AutoUpdaterDotNET
 Imports System.Drawing.Drawing2D
 
 Partial Public Class Form1
-    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()

@@ -11,7 +11,6 @@ Imports System.Xml.Serialization
 Imports AutoUpdaterDotNET
 
 Partial Public Class Form1
-    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
     ''' <summary>
     ''' Repeats a one-pixel move for as long as an arrow is held. Each MouseDown starts the timer

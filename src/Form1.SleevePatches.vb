@@ -3,7 +3,6 @@ Imports System.Drawing.Imaging
 Imports ComponentFactory.Krypton.Toolkit
 
 Partial Public Class Form1
-    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
     ''' <summary>
     ''' Holds the name of the nudge button being held down. It is set on MouseDown and kept while

@@ -1,6 +1,4 @@
 Partial Public Class Form1
-    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
-
 
     Private Sub cboShading_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboShading.SelectedIndexChanged
         ' Ignored until the form is loaded, so the initial combo value does not overwrite

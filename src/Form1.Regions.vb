@@ -2,7 +2,6 @@ Imports ComponentFactory.Krypton.Toolkit
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Form1
-    Inherits KryptonForm
 
     'Required by the Windows Form Designer
 

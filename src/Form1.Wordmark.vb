@@ -6,7 +6,6 @@ Imports System.Runtime.InteropServices
 Imports ComponentFactory.Krypton.Toolkit
 
 Partial Public Class Form1
-    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
     'Load wordmark image from file
     Private Sub btnAddImage_Click(sender As System.Object, e As System.EventArgs) Handles btnAddImage.Click
