@@ -168,8 +168,7 @@ Partial Public Class Form1
             objMoving.Y = futurePosition.Y
         End If
 shortCircuitOut:
-        Dim f As New Point(objMoving.X, objMoving.Y)
-        Return f
+        Return New Point(objMoving.X, objMoving.Y)
     End Function
     ''' <summary>
     ''' Stores the eyedropper colour into the c field that selColor picks. A selColor outside 1-26

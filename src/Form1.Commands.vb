@@ -195,10 +195,7 @@ Partial Class Form1
                 KryptonTaskDialog.WindowTitle = "Save location in Options not found!"
                 KryptonTaskDialog.MainInstruction = "Folder does not exist."
                 KryptonTaskDialog.Content = JerseyFolder
-                KryptonTaskDialog.Icon = _
-                    CType(System.Enum.Parse(GetType(MessageBoxIcon), _
-                                            MessageBoxIcon.Exclamation), _
-                          MessageBoxIcon)
+                KryptonTaskDialog.Icon = MessageBoxIcon.Exclamation
 
                 KryptonTaskDialog.CommonButtons = ComponentFactory.Krypton.Toolkit.TaskDialogButtons.Yes
 

@@ -83,15 +83,14 @@ Partial Public Class Form1
                 KryptonTaskDialog.MainInstruction = "Exiting Jersey Creator"
                 KryptonTaskDialog.Content = "Are you sure you want to exit?"
 
-                KryptonTaskDialog.Icon = CType([Enum].Parse(GetType(MessageBoxIcon), MessageBoxIcon.Question), MessageBoxIcon)
+                KryptonTaskDialog.Icon = MessageBoxIcon.Question
                 KryptonTaskDialog.CheckboxText = "Don't ask me this again."
                 KryptonTaskDialog.CommonButtons = TaskDialogButtons.Yes Or TaskDialogButtons.No
 
                 ' The checkbox state is read after the dialog closes, and only on Yes.
                 r = KryptonTaskDialog.ShowDialog(Me)
 
-                ' 6 is the value of DialogResult.Yes.
-                If r = 6 Then 'Yes
+                If r = DialogResult.Yes Then
                     If KryptonTaskDialog.CheckboxState = True Then
                         ConfirmExit = False
                         ' Saves the options right away so "don't ask again" applies on the next

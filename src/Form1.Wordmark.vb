@@ -55,7 +55,7 @@ Partial Public Class Form1
                 nudWordmarkAngle.Value = 359
             Else
                 nudWordmarkAngle.Enabled = True
-                WordmarkAngle = CSng(nudWordmarkAngle.Value)
+                WordmarkAngle = nudWordmarkAngle.Value
                 'Rotate and scale image
                 scaleImage(originalLogo1, 1, CInt(WordmarkAngle))
                 If Not DoNotLoad Then
@@ -375,7 +375,7 @@ Partial Public Class Form1
             ElseIf nudAngle.Value < 0 Then
                 nudAngle.Value = 359
             Else
-                selTextAngle = CSng(nudAngle.Value)
+                selTextAngle = nudAngle.Value
                 If Not DoNotLoad Then
                     pbJersey.Invalidate()
                 End If
@@ -391,7 +391,7 @@ Partial Public Class Form1
             ElseIf nudAngle2.Value < 0 Then
                 nudAngle2.Value = 359
             Else
-                selTextAngle2 = CSng(nudAngle2.Value)
+                selTextAngle2 = nudAngle2.Value
                 If Not DoNotLoad Then
                     pbJersey.Invalidate()
                 End If

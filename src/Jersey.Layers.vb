@@ -9,7 +9,7 @@ Partial Module Jersey
         Select Case selMisc
 
             Case 1
-                Dim MiscColor As Brush = New SolidBrush(Color.FromArgb(CInt(c20.R), CInt(c20.G), CInt(c20.B)))
+                Dim MiscColor As Brush = New SolidBrush(Color.FromArgb(c20.R, c20.G, c20.B))
                 ' Four small wedges, two each side, mirrored about the jersey's centre line (x
                 ' near 351). Each polygon repeats its first point to close the outline.
                 e.Graphics.FillPolygon(MiscColor, {New Point(297, 318), New Point(313, 333), New Point(306, 330), New Point(295, 320), New Point(297, 318)})
@@ -20,8 +20,8 @@ Partial Module Jersey
 
             Case 2
                 Dim MiscPath As New GraphicsPath
-                Dim MiscPathPen As New Pen(Color.FromArgb(CInt(c21.R), CInt(c21.G), CInt(c21.B)), 2)
-                Dim MiscPathBrush As Brush = New SolidBrush(Color.FromArgb(CInt(c20.R), CInt(c20.G), CInt(c20.B)))
+                Dim MiscPathPen As New Pen(Color.FromArgb(c21.R, c21.G, c21.B), 2)
+                Dim MiscPathBrush As Brush = New SolidBrush(Color.FromArgb(c20.R, c20.G, c20.B))
 
                 ' One path object is reused for every shape. Reset clears the previous figure so
                 ' each FillPath or DrawPath covers only the shape just built.
@@ -162,7 +162,7 @@ Partial Module Jersey
 
             Case 4
                 Dim ZipperPart As New Drawing2D.GraphicsPath
-                Dim ZipperBrush As Brush = New SolidBrush(Color.FromArgb(CInt(c4.R), CInt(c4.G), CInt(c4.B)))
+                Dim ZipperBrush As Brush = New SolidBrush(Color.FromArgb(c4.R, c4.G, c4.B))
                 Dim ImgZipper As Image = My.Resources.Zipper
 
                 If selButtons = 4 Then
@@ -181,7 +181,7 @@ Partial Module Jersey
 
             Case 5
                 Dim ButtonsShadow As Image = My.Resources.ButtonShadow
-                Dim ButtonBrush As Brush = New SolidBrush(Color.FromArgb(CInt(c22.R), CInt(c22.G), CInt(c22.B)))
+                Dim ButtonBrush As Brush = New SolidBrush(Color.FromArgb(c22.R, c22.G, c22.B))
                 Dim ButtonColored As Image = My.Resources.colorbuttonshadows
 
                 ButtonsShadow = SetImgOpacity(ButtonsShadow, ButtonsOpacity)
@@ -201,7 +201,7 @@ Partial Module Jersey
 
             Case 6
                 Dim ButtonsShadow As Image = My.Resources.ButtonShadow
-                Dim ButtonBrush As Brush = New SolidBrush(Color.FromArgb(CInt(c22.R), CInt(c22.G), CInt(c22.B)))
+                Dim ButtonBrush As Brush = New SolidBrush(Color.FromArgb(c22.R, c22.G, c22.B))
                 Dim ButtonColored As Image = My.Resources.colorbuttonshadowsgap
 
                 ButtonsShadow = SetImgOpacity(ButtonsShadow, ButtonsOpacity)
@@ -377,9 +377,9 @@ Partial Module Jersey
         TextPath.AddLine(New Point(1, 75), New Point(CInt(selFontSize * letterCount + 120), 75))
         textonpath.PathDataTOP = TextPath.PathData
         textonpath.FontTOP = New Font(selFont.Name, selFontSize, selFontStyle)
-        textonpath.FillColorTOP = Color.FromArgb(CInt(c5.R), CInt(c5.G), CInt(c5.B))
-        textonpath.ColorTOP1 = Color.FromArgb(CInt(c6.R), CInt(c6.G), CInt(c6.B))
-        textonpath.ColorTOP2 = Color.FromArgb(CInt(c17.R), CInt(c17.G), CInt(c17.B))
+        textonpath.FillColorTOP = Color.FromArgb(c5.R, c5.G, c5.B)
+        textonpath.ColorTOP1 = Color.FromArgb(c6.R, c6.G, c6.B)
+        textonpath.ColorTOP2 = Color.FromArgb(c17.R, c17.G, c17.B)
         textonpath.TextTOP = strText
         textonpath.ShowPath = False
         textonpath.PathAlignTOP = PathAlign.Center
@@ -400,9 +400,9 @@ Partial Module Jersey
         TextPath.AddLine(New Point(1, 75), New Point(CInt(selFontSize * letterCount + 120), 75))
         textonpath.PathDataTOP = TextPath.PathData
         textonpath.FontTOP = New Font(selFont.Name, selFontSize, selFontStyle)
-        textonpath.FillColorTOP = Color.FromArgb(CInt(c5.R), CInt(c5.G), CInt(c5.B))
-        textonpath.ColorTOP1 = Color.FromArgb(CInt(c6.R), CInt(c6.G), CInt(c6.B))
-        textonpath.ColorTOP2 = Color.FromArgb(CInt(c17.R), CInt(c17.G), CInt(c17.B))
+        textonpath.FillColorTOP = Color.FromArgb(c5.R, c5.G, c5.B)
+        textonpath.ColorTOP1 = Color.FromArgb(c6.R, c6.G, c6.B)
+        textonpath.ColorTOP2 = Color.FromArgb(c17.R, c17.G, c17.B)
         textonpath.TextTOP = strText
         textonpath.ShowPath = False
         textonpath.PathAlignTOP = PathAlign.Center
@@ -438,9 +438,9 @@ Partial Module Jersey
 
         textonpath.PathDataTOP = TextPath.PathData
         textonpath.FontTOP = New Font(selFont.Name, selFontSize, selFontStyle)
-        textonpath.FillColorTOP = Color.FromArgb(CInt(c5.R), CInt(c5.G), CInt(c5.B))
-        textonpath.ColorTOP1 = Color.FromArgb(CInt(c6.R), CInt(c6.G), CInt(c6.B))
-        textonpath.ColorTOP2 = Color.FromArgb(CInt(c17.R), CInt(c17.G), CInt(c17.B))
+        textonpath.FillColorTOP = Color.FromArgb(c5.R, c5.G, c5.B)
+        textonpath.ColorTOP1 = Color.FromArgb(c6.R, c6.G, c6.B)
+        textonpath.ColorTOP2 = Color.FromArgb(c17.R, c17.G, c17.B)
         textonpath.TextTOP = strText
         textonpath.ShowPath = False
         textonpath.PathAlignTOP = PathAlign.Center
@@ -465,9 +465,9 @@ Partial Module Jersey
         ' The swash uses its own font family, size and style, but the same three colours and
         ' outline sizes as the main text.
         textonpath.FontTOP = New Font(SwashFont.FontFamily, SwashFont.Size, SwashFont.Style)
-        textonpath.FillColorTOP = Color.FromArgb(CInt(c5.R), CInt(c5.G), CInt(c5.B))
-        textonpath.ColorTOP1 = Color.FromArgb(CInt(c6.R), CInt(c6.G), CInt(c6.B))
-        textonpath.ColorTOP2 = Color.FromArgb(CInt(c17.R), CInt(c17.G), CInt(c17.B))
+        textonpath.FillColorTOP = Color.FromArgb(c5.R, c5.G, c5.B)
+        textonpath.ColorTOP1 = Color.FromArgb(c6.R, c6.G, c6.B)
+        textonpath.ColorTOP2 = Color.FromArgb(c17.R, c17.G, c17.B)
         textonpath.TextTOP = strSwash
         textonpath.ShowPath = False
         textonpath.PathAlignTOP = PathAlign.Center
@@ -491,9 +491,9 @@ Partial Module Jersey
         ' The second text has its own font, style, colours and outline sizes, but shares
         ' selFontSize with the first text.
         textonpath.FontTOP = New Font(selFont2.Name, selFontSize, selFontStyle2)
-        textonpath.FillColorTOP = Color.FromArgb(CInt(c24.R), CInt(c24.G), CInt(c24.B))
-        textonpath.ColorTOP1 = Color.FromArgb(CInt(c25.R), CInt(c25.G), CInt(c25.B))
-        textonpath.ColorTOP2 = Color.FromArgb(CInt(c26.R), CInt(c26.G), CInt(c26.B))
+        textonpath.FillColorTOP = Color.FromArgb(c24.R, c24.G, c24.B)
+        textonpath.ColorTOP1 = Color.FromArgb(c25.R, c25.G, c25.B)
+        textonpath.ColorTOP2 = Color.FromArgb(c26.R, c26.G, c26.B)
         textonpath.TextTOP = strText2
         textonpath.ShowPath = False
         textonpath.PathAlignTOP = PathAlign.Center

@@ -66,7 +66,7 @@ Partial Module Jersey
     ''' <summary>
     ''' Returns a new image of the same size and leaves imgPic unchanged.
     ''' </summary>
-    Function SetImgOpacity(imgPic As Image, imgOpac As [Single]) As Image
+    Function SetImgOpacity(imgPic As Image, imgOpac As Single) As Image
 
         ' A new Bitmap starts fully transparent, so the lowered alpha shows through.
         Dim bmp As New Bitmap(imgPic.Width, imgPic.Height)

@@ -14,9 +14,9 @@ Public Class KryptonCheckBoxUndoRedoCommand
     Public Sub New(ByVal AUndoMonitor As BaseUndoRedoMonitor, _
                                             ByVal AMonitorControl As Control)
         MyBase.New(AUndoMonitor, AMonitorControl)
-        ' Stores the CheckState enum; the cast throws InvalidCastException if the control is not a
-        ' KryptonCheckBox.
-        UndoRedoData = CType(Control, ComponentFactory.Krypton.Toolkit.KryptonCheckBox).CheckState
+        ' Stores the CheckState enum; reading Control throws InvalidCastException if the control is
+        ' not a KryptonCheckBox.
+        UndoRedoData = Me.Control.CheckState
     End Sub
 
     Public Sub New(ByVal AUndoMonitor As BaseUndoRedoMonitor, _

@@ -18,8 +18,8 @@ Public Class KryptonColorButtonMonitor
 
     Public Overrides Function Monitor(ByVal AControl As Control) As Boolean
         If TypeOf AControl Is KryptonColorButton Then
-            AddHandler CType(AControl, KryptonColorButton).Enter, AddressOf KryptonColorButton_Enter
-            AddHandler CType(AControl, KryptonColorButton).Leave, AddressOf KryptonColorButton_Leave
+            AddHandler AControl.Enter, AddressOf KryptonColorButton_Enter
+            AddHandler AControl.Leave, AddressOf KryptonColorButton_Leave
 
             Return True
         Else

@@ -13,7 +13,7 @@ Public Class KryptonRadioButtonUndoRedoCommand
     Public Sub New(ByVal AUndoMonitor As BaseUndoRedoMonitor, _
                                       ByVal AMonitorControl As Control)
         MyBase.New(AUndoMonitor, AMonitorControl)
-        UndoRedoData = CType(Control, ComponentFactory.Krypton.Toolkit.KryptonRadioButton).Checked
+        UndoRedoData = Me.Control.Checked
     End Sub
 
     ''' <summary>

@@ -36,6 +36,6 @@ Public Class KryptonTrackBarUndoRedoCommand
     End Sub
     Public Overrides Function CommandAsText() As String
         ' This is the text shown for the step, for example "Change to '5'".
-        Return String.Format("Change to '{0}'", UndoRedoValue.ToString)
+        Return String.Format("Change to '{0}'", UndoRedoValue)
     End Function
 End Class

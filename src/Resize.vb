@@ -165,9 +165,7 @@ Module Resize
             h_w = Newr.Size.Width
         End If
 
-        Dim NewR1 As Rectangle = New Rectangle(0, 0, h_w, h_w)
-
-        Return NewR1
+        Return New Rectangle(0, 0, h_w, h_w)
 
     End Function
 
@@ -233,11 +231,11 @@ Module Resize
         Dim p7 = -w1 + h2
         Dim p8 = -w1 + -h2
 
-        Dim Min_P1_P5_P2_P6 = CSng(Math.Min(p1, Math.Min(p5, Math.Min(p2, p6))))
-        Dim Max_P1_P5_P2_P6 = CSng(Math.Max(p1, Math.Max(p5, Math.Max(p2, p6))))
+        Dim Min_P1_P5_P2_P6 = Math.Min(p1, Math.Min(p5, Math.Min(p2, p6)))
+        Dim Max_P1_P5_P2_P6 = Math.Max(p1, Math.Max(p5, Math.Max(p2, p6)))
 
-        Dim Min_P3_P7_P4_P8 = CSng(Math.Min(p3, Math.Min(p7, Math.Min(p4, p8))))
-        Dim Max_P3_P7_P4_P8 = CSng(Math.Max(p3, Math.Max(p7, Math.Max(p4, p8))))
+        Dim Min_P3_P7_P4_P8 = Math.Min(p3, Math.Min(p7, Math.Min(p4, p8)))
+        Dim Max_P3_P7_P4_P8 = Math.Max(p3, Math.Max(p7, Math.Max(p4, p8)))
 
         With R_BoundingBox
             .Height = CInt(Max_P3_P7_P4_P8 - Min_P3_P7_P4_P8)
@@ -261,7 +259,7 @@ Module Resize
         Try
             ' Locking as 32bppArgb fixes 4 bytes per pixel with alpha as the fourth byte, whatever
             ' the source format is.
-            srcData = source.LockBits(New Rectangle(0, 0, source.Width, source.Height), ImageLockMode.[ReadOnly], Imaging.PixelFormat.Format32bppArgb)
+            srcData = source.LockBits(New Rectangle(0, 0, source.Width, source.Height), ImageLockMode.ReadOnly, Imaging.PixelFormat.Format32bppArgb)
 
             Dim buf As Byte() = New Byte(srcData.Height * srcData.Stride - 1) {}
             Marshal.Copy(srcData.Scan0, buf, 0, buf.Length)

@@ -20,8 +20,8 @@ Public Class gEyeDropperMonitor
 
     Public Overrides Function Monitor(ByVal AControl As Control) As Boolean
         If TypeOf AControl Is gEyeDropper Then
-            AddHandler CType(AControl, gEyeDropper).MouseDown, AddressOf gEyeDropper_MouseDown
-            AddHandler CType(AControl, gEyeDropper).Leave, AddressOf gEyeDropper_Leave
+            AddHandler AControl.MouseDown, AddressOf gEyeDropper_MouseDown
+            AddHandler AControl.Leave, AddressOf gEyeDropper_Leave
             Return True
         Else
             Return False

@@ -107,14 +107,14 @@ Module modFileIO
                     While reader.Read()
                         Select Case reader.NodeType
                             Case XmlNodeType.Element
-                                If (reader.Name = "Save_Folder") Then JerseyFolder = reader.ReadInnerXml().ToString()
-                                If (reader.Name = "Templates_Folder") Then TemplatesFolder = reader.ReadInnerXml().ToString()
-                                If (reader.Name = "Profile_Pic_Folder") Then ProfilePicFolder = reader.ReadInnerXml().ToString()
+                                If (reader.Name = "Save_Folder") Then JerseyFolder = reader.ReadInnerXml()
+                                If (reader.Name = "Templates_Folder") Then TemplatesFolder = reader.ReadInnerXml()
+                                If (reader.Name = "Profile_Pic_Folder") Then ProfilePicFolder = reader.ReadInnerXml()
                                 ' The text becomes a Boolean by implicit conversion. "True",
                                 ' "False" or a number work; anything else throws, the catch shows
                                 ' the message, and elements later in the file are not read.
-                                If (reader.Name = "Confirm_Exit") Then ConfirmExit = reader.ReadInnerXml().ToString()
-                                If (reader.Name = "AutoUpdateOn") Then AutoUpdateOn = reader.ReadInnerXml().ToString()
+                                If (reader.Name = "Confirm_Exit") Then ConfirmExit = reader.ReadInnerXml()
+                                If (reader.Name = "AutoUpdateOn") Then AutoUpdateOn = reader.ReadInnerXml()
 
                         End Select
                     End While
@@ -173,7 +173,7 @@ Module modFileIO
                         Select Case reader.NodeType
                             Case XmlNodeType.Element
                                 For i As Integer = 0 To Jersey.aPaintDefaultOrder.Count - 1
-                                    If (reader.Name = "aPaint" & i) Then Jersey.aPaintDefaultOrder(i) = reader.ReadInnerXml().ToString()
+                                    If (reader.Name = "aPaint" & i) Then Jersey.aPaintDefaultOrder(i) = reader.ReadInnerXml()
                                 Next
                         End Select
                     End While

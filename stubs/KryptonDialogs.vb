@@ -68,11 +68,10 @@ Namespace ComponentFactory.Krypton.Toolkit
                     y += line.Height + 10
                 Next
                 For Each cmd As KryptonTaskDialogCommand In CommandButtons
-                    Dim c As KryptonTaskDialogCommand = cmd
                     Dim b As New Button With {.Text = cmd.Text, .Image = cmd.Image, .Bounds = New Rectangle(56, y, 340, 36),
                                               .TextImageRelation = TextImageRelation.ImageBeforeText, .ImageAlign = ContentAlignment.MiddleLeft,
                                               .TextAlign = ContentAlignment.MiddleLeft, .DialogResult = DialogResult.OK}
-                    AddHandler b.Click, Sub(s, e) clicked = c
+                    AddHandler b.Click, Sub(s, e) clicked = cmd
                     f.Controls.Add(b)
                     y += 40
                 Next

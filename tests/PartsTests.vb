@@ -11,15 +11,15 @@ Public Class PartsTests
         ' Combo, choice, the slot menu item picked after it (0: keep the slot the choice picks), a
         ' pixel where the part lies in that slot's colour.
         Dim rows = {
-            Tuple.Create(CType(f.cboPiping, ComboBox), "Single 2px", 0, New Point(342, 420)),
-            Tuple.Create(CType(f.cboPiping, ComboBox), "Double #3", 9, New Point(339, 420)),
-            Tuple.Create(CType(f.cboV_Neck, ComboBox), "Thick", 0, New Point(174, 305)),
-            Tuple.Create(CType(f.cboSleeveStripes, ComboBox), "TriColor", 18, New Point(239, 190)),
-            Tuple.Create(CType(f.cboShoulders, ComboBox), "Shoulders", 0, New Point(262, 300)),
-            Tuple.Create(CType(f.cboSidePanels, ComboBox), "Medium", 0, New Point(455, 420)),
-            Tuple.Create(CType(f.cboMiscellaneous, ComboBox), "Placket", 21, New Point(362, 440)),
-            Tuple.Create(CType(f.cboPinstripes, ComboBox), "Bi-Color", 0, New Point(348, 420)),
-            Tuple.Create(CType(f.cboButtons, ComboBox), "Colored Full", 0, New Point(353, 461))}
+            Tuple.Create(f.cboPiping, "Single 2px", 0, New Point(342, 420)),
+            Tuple.Create(f.cboPiping, "Double #3", 9, New Point(339, 420)),
+            Tuple.Create(f.cboV_Neck, "Thick", 0, New Point(174, 305)),
+            Tuple.Create(f.cboSleeveStripes, "TriColor", 18, New Point(239, 190)),
+            Tuple.Create(f.cboShoulders, "Shoulders", 0, New Point(262, 300)),
+            Tuple.Create(f.cboSidePanels, "Medium", 0, New Point(455, 420)),
+            Tuple.Create(f.cboMiscellaneous, "Placket", 21, New Point(362, 440)),
+            Tuple.Create(f.cboPinstripes, "Bi-Color", 0, New Point(348, 420)),
+            Tuple.Create(f.cboButtons, "Colored Full", 0, New Point(353, 461))}
         Dim i = 0
         For Each r In rows
             i += 1
