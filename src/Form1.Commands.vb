@@ -277,7 +277,7 @@ Partial Class Form1
         Me.Close()
     End Sub
 
-    Private Sub btnProfilePicture_Click(sender As Object, e As EventArgs) Handles btnImportProfilePic.Click
+    Private Sub btnImportProfilePic_Click(sender As Object, e As EventArgs) Handles btnImportProfilePic.Click
         OpenFileDialog1.Title = "Open OOTP Profile Picture"
         OpenFileDialog1.Filter = "Image Files (*.png)|*.png"
         OpenFileDialog1.InitialDirectory = ProfilePicFolder
@@ -298,7 +298,7 @@ Partial Class Form1
         End Try
     End Sub
 
-    Private Sub btnExtraLayer_Click(sender As Object, e As EventArgs) Handles btnImportLayer.Click
+    Private Sub btnImportLayer_Click(sender As Object, e As EventArgs) Handles btnImportLayer.Click
         OpenFileDialog1.Title = "Import Layer"
         OpenFileDialog1.Filter = "Image Files (*.png)|*.png"
         OpenFileDialog1.InitialDirectory = ""

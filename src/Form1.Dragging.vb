@@ -47,7 +47,7 @@ Partial Public Class Form1
     ''' The form's wheel event resizes whichever item the last hover pass flagged. The ElseIf order
     ''' decides which one when several flags are True, and only that item changes per notch.
     ''' </summary>
-    Private Sub pbNewLogo_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseWheel
+    Private Sub Form1_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseWheel
         If overpic1 Then
             If e.Delta > 0 Then
                 ' Each notch moves both sides by 2 whatever the wheel delta. Growth stops once a
@@ -239,7 +239,7 @@ Partial Public Class Form1
     ''' Every item under the pointer starts dragging, so overlapping items can all have their flags
     ''' set. MouseMove moves only the first of them in its ElseIf order.
     ''' </summary>
-    Private Sub picCanvas_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbJersey.MouseDown
+    Private Sub pbJersey_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbJersey.MouseDown
         If FromImage = True Then ' if upload image is selected... instead of using text
             If PointIsOverPicture(e.X, e.Y) Then 'large text patch
                 Dragging = True
@@ -363,7 +363,7 @@ Partial Public Class Form1
     ''' Only one drag branch runs per move, chosen by ElseIf order. A branch also requires its path
     ''' to still be selected, so changing selTextPath mid-drag stops that item from following.
     ''' </summary>
-    Private Sub picCanvas_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbJersey.MouseMove
+    Private Sub pbJersey_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbJersey.MouseMove
         If Dragging = True And FromImage = True Then
             Dim newLocation As Point = New Point(e.X + OffsetX, e.Y + OffsetY)
             ' The value returned by moveIsInBounds is stored, not the raw pointer position.
@@ -586,7 +586,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Releasing the button ends every drag at once, since MouseDown may have started several.
     ''' </summary>
-    Private Sub pbNewLogo_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbJersey.MouseUp
+    Private Sub pbJersey_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbJersey.MouseUp
         Dragging = False
         Dragging2 = False
         Dragging3 = False

@@ -153,12 +153,12 @@ Partial Module Jersey
 
             Case 3
                 Dim ButtonsShadow As Image = My.Resources.ButtonShadow
-                Dim ButtonsGap As Image = My.Resources.ButtonsFull
+                Dim ButtonsFull As Image = My.Resources.ButtonsFull
                 ButtonsShadow = SetImgOpacity(ButtonsShadow, ButtonsOpacity)
                 e.Graphics.DrawImage(ButtonsShadow, 0, 0, 512, 512)
-                e.Graphics.DrawImage(ButtonsGap, 0, 0, 512, 512)
+                e.Graphics.DrawImage(ButtonsFull, 0, 0, 512, 512)
                 ButtonsShadow.Dispose()
-                ButtonsGap.Dispose()
+                ButtonsFull.Dispose()
 
             Case 4
                 Dim ZipperPart As New Drawing2D.GraphicsPath
@@ -421,15 +421,15 @@ Partial Module Jersey
         Dim textonpath As New TextOnPath
         ' The extra 1 keeps the curve from collapsing to a single point for very short text and
         ' widens it a step for each letter.
-        Dim letterCount = strText.Length + 1
+        Dim multi = strText.Length + 1
 
-        ' Every point scales with letterCount, so the arch keeps its shape as it grows. For "ABC"
-        ' (count 4): (1,328), (204,252), (404,252), (604,328). The middle points have smaller y,
+        ' Every point scales with multi, so the arch keeps its shape as it grows. For "ABC"
+        ' (multi 4): (1,328), (204,252), (404,252), (604,328). The middle points have smaller y,
         ' so the text arches upward.
-        Dim pt1 As PointF = New Point(1, (82 * letterCount))
-        Dim pt2 As PointF = New Point((51 * letterCount), (63 * letterCount))
-        Dim pt3 As PointF = New Point((101 * letterCount), (63 * letterCount))
-        Dim pt4 As PointF = New Point((151 * letterCount), (82 * letterCount))
+        Dim pt1 As PointF = New Point(1, (82 * multi))
+        Dim pt2 As PointF = New Point((51 * multi), (63 * multi))
+        Dim pt3 As PointF = New Point((101 * multi), (63 * multi))
+        Dim pt4 As PointF = New Point((151 * multi), (82 * multi))
 
         Dim ptarray() As PointF = {pt1, pt2, pt3, pt4}
         ' AddCurve fits a cardinal spline that passes through all four points, unlike a Bezier,

@@ -70,17 +70,17 @@ Partial Module Jersey
 
         ' A new Bitmap starts fully transparent, so the lowered alpha shows through.
         Dim bmp As New Bitmap(imgPic.Width, imgPic.Height)
-        Dim graphic__1 As Graphics = Graphics.FromImage(bmp)
+        Dim graphic As Graphics = Graphics.FromImage(bmp)
         Dim colormatrix As New ColorMatrix()
         ' Matrix33 scales alpha only. A value of 0.5 halves every pixel's alpha and leaves the
         ' colour channels as they are.
         colormatrix.Matrix33 = imgOpac
         Dim imgAttribute As New ImageAttributes()
-        imgAttribute.SetColorMatrix(colormatrix, ColorMatrixFlag.[Default], ColorAdjustType.Bitmap)
-        graphic__1.DrawImage(imgPic, New Rectangle(0, 0, bmp.Width, bmp.Height), 0, 0, imgPic.Width, imgPic.Height, _
+        imgAttribute.SetColorMatrix(colormatrix, ColorMatrixFlag.Default, ColorAdjustType.Bitmap)
+        graphic.DrawImage(imgPic, New Rectangle(0, 0, bmp.Width, bmp.Height), 0, 0, imgPic.Width, imgPic.Height, _
          GraphicsUnit.Pixel, imgAttribute)
 
-        graphic__1.Dispose()
+        graphic.Dispose()
         imgAttribute.Dispose()
 
         Return bmp

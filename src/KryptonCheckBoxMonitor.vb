@@ -25,10 +25,10 @@ Public Class KryptonCheckBoxMonitor
         Data = DirectCast(sender, KryptonCheckBox).CheckState
     End Sub
     Private Sub Control_Leave(ByVal sender As Object, ByVal e As EventArgs)
-        Dim NewText As CheckState = DirectCast(sender, KryptonCheckBox).CheckState
+        Dim NewState As CheckState = DirectCast(sender, KryptonCheckBox).CheckState
         ' Toggling back to the starting state before leaving records nothing. The command keeps
         ' the state from Enter, the one to go back to.
-        If Not Data = NewText Then
+        If Not Data = NewState Then
             Me.AddCommand(UndoRedoCommandType.UndoCommand, _
                           New KryptonCheckBoxUndoRedoCommand(Me, _
                                                              CType(sender, Control), _

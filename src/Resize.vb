@@ -298,18 +298,18 @@ Module Resize
 
             ' Find Top
             For y As Integer = 0 To srcData.Height - 1
-                Dim foundPixelInColumn As Boolean = False
+                Dim foundPixelInRow As Boolean = False
                 ' Each later scan starts from bounds already found, to skip pixels known to be
                 ' transparent.
                 For x As Integer = left To srcData.Width - 1
                     Dim alpha As Byte = buf(y * srcData.Stride + 4 * x + 3)
                     If alpha <> 0 Then
                         top = y
-                        foundPixelInColumn = True
+                        foundPixelInRow = True
                         Exit For
                     End If
                 Next
-                If foundPixelInColumn Then
+                If foundPixelInRow Then
                     Exit For
                 End If
             Next
@@ -333,16 +333,16 @@ Module Resize
 
             ' ---- Find Bottom
             For y As Integer = srcData.Height - 1 To top Step -1
-                Dim foundPixelInColumn As Boolean = False
+                Dim foundPixelInRow As Boolean = False
                 For x = left To right
                     Dim alpha As Byte = buf(y * srcData.Stride + 4 * x + 3)
                     If alpha <> 0 Then
                         bottom = y
-                        foundPixelInColumn = True
+                        foundPixelInRow = True
                         Exit For
                     End If
                 Next
-                If foundPixelInColumn Then
+                If foundPixelInRow Then
                     Exit For
                 End If
             Next

@@ -1239,20 +1239,20 @@ Module modFileIO
                     ' template saved only through the command added below.
                     .CommonButtons = ComponentFactory.Krypton.Toolkit.TaskDialogButtons.Yes
 
-                    Dim Command1 As New KryptonTaskDialogCommand
-                    Command1.Text = "Create Folder Now"
-                    Command1.Image = My.Resources.arrow_right_green
+                    Dim btnCreateFolder As New KryptonTaskDialogCommand
+                    btnCreateFolder.Text = "Create Folder Now"
+                    btnCreateFolder.Image = My.Resources.arrow_right_green
                     ' CreateFolder_Execute takes no parameters; Visual Basic's relaxed delegate
                     ' conversion lets it handle Execute.
-                    AddHandler Command1.Execute, AddressOf CreateFolder_Execute
-                    .CommandButtons.Add(Command1)
+                    AddHandler btnCreateFolder.Execute, AddressOf CreateFolder_Execute
+                    .CommandButtons.Add(btnCreateFolder)
 
                     'Show the task dialog
                     .ShowDialog()
 
                     'After showing dialog remove the command from the buttons collection
                     .CommandButtons.Clear()
-                    Command1.Dispose()
+                    btnCreateFolder.Dispose()
                     .Dispose()
                 End With
 
