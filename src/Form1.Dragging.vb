@@ -2,7 +2,6 @@ Imports System.Resources
 Imports System.Runtime.InteropServices
 Imports Microsoft.Win32
 Imports AutoUpdaterDotNET
-Imports ComponentFactory.Krypton.Toolkit
 Imports System.Drawing.Imaging
 Imports System.Drawing.Drawing2D
 Imports System.Drawing.Text

@@ -1,5 +1,3 @@
-Imports ComponentFactory.Krypton.Toolkit
-
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Form1
 

@@ -1,7 +1,6 @@
 Imports System.Drawing.Drawing2D
 Imports AutoUpdaterDotNET
 Imports ColorPickerLib
-Imports ComponentFactory.Krypton.Toolkit
 Partial Public Class Form1
 
     ''' <summary>
